@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Module BoardEngine
+Partial Module BoardEngine
 
 	Public MineCount As Integer
 	Public LastRow As Short
@@ -630,7 +630,7 @@ Module BoardEngine
 		Fig = Board.GetCount(x, y)
 
 		If Fig > 0 Then
-			Cells(Fig).Capture()
+			Cells(Fig).ResetPosition()
 			Pictures(Fig).Visible = False
 			Beep()
 			Return True
@@ -653,7 +653,7 @@ L1:
 		Fig = Board.GetCount(x, y)
 
 		If Fig > 0 Then
-			Cells(Fig).Capture()
+			Cells(Fig).ResetPosition()
 		End If
 L0:
 		Exit Sub

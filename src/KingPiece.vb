@@ -156,7 +156,7 @@ Public NotInheritable Class KingPiece
         End If
         ' MoveCount is overwritten on every call, so an inactive piece resets it to 0 rather than
         ' keeping the last list.
-        MoveCount = count
+        NumberOfMoves = count
         Return count
     End Function
 

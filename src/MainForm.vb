@@ -63,7 +63,7 @@ Partial Class MainForm
 
         Do
             Call BoardEngine.FindBestMove(GameNum, i)
-            ' A result outside 1..32 means the engine found no move. Clearing History.Allow ends
+            ' A result outside 1..32 means the engine found no move. Clearing History.GetDirty() ends
             ' this loop and blocks further engine turns until a new game.
             If GameNum < 1 Or GameNum > 32 Then
                 If BoardEngine.HasAdjacentMine(BoardEngine.TurnSign) Then
@@ -71,7 +71,7 @@ Partial Class MainForm
                 Else
                     MsgBox(StringDecoder.GetString(1046114179))
                 End If
-                BoardEngine.History.Allow = False           ' Disallow Undoing
+                BoardEngine.History.SetDirty(False)           ' Disallow Undoing
                 CheckTimer.Enabled = False                  ' Stop Timer
             Else
                 Call BoardEngine.PlayCell(GameNum, i)
@@ -84,7 +84,7 @@ Partial Class MainForm
             ' TurnSign is 1 or -1, so the flag index is 2 or 0. For example, TurnSign = -1 reads
             ' PendingFlags(0). The engine keeps playing only while undoing is still allowed and
             ' the side now to move has its flag off.
-            GameAvailable = BoardEngine.History.Allow And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign)
+            GameAvailable = BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign)
         Loop While GameAvailable
     End Sub
 
@@ -113,7 +113,7 @@ Partial Class MainForm
 #End Region
 
     Private Sub NewForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        BoardEngine.History.Allow = True        ' allow Undoing
+        BoardEngine.History.SetDirty(True)        ' allow Undoing
         BoardEngine.PendingFlags(0) = False
         ' With TurnSign = 1, PendingFlags(2) is the flag checked, and it starts True, so the
         ' engine does not open the game.
@@ -149,22 +149,22 @@ Partial Class MainForm
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = CShort(sCell.Tag)
-        move.FromX = BoardEngine.Cells(CInt(sCell.Tag)).Row
-        move.FromY = BoardEngine.Cells(CInt(sCell.Tag)).Column
+        move.FromRow = BoardEngine.Cells(CInt(sCell.Tag)).Row
+        move.FromColumn = BoardEngine.Cells(CInt(sCell.Tag)).Column
         ' offsetX and offsetY are the mouse position inside the dragged tile. Adding them to the
         ' tile's position gives the drop point in form coordinates.
-        move.ToX = ColumnFromX(sCell.Left + offsetX)
-        move.ToY = RowFromY(sCell.Top + offsetY)
-        move.CapturedPiece = BoardEngine.Board.GetCount(move.ToX, move.ToY)
-        If move.CapturedPiece > 0 Then
-            move.CapturedX = move.ToX
-            move.CapturedY = move.ToY
+        move.ToRow = ColumnFromX(sCell.Left + offsetX)
+        move.ToColumn = RowFromY(sCell.Top + offsetY)
+        move.Captured = BoardEngine.Board.GetCount(move.ToRow, move.ToColumn)
+        If move.Captured > 0 Then
+            move.CapturedRow = move.ToRow
+            move.CapturedColumn = move.ToColumn
         End If
         If BoardEngine.IsMoveValid(move) Then
             ' The target piece is hidden before the mover lands on its cell.
-            BoardEngine.TryHideCell(move.CapturedX, move.CapturedY)
-            BoardEngine.Cells(move.Piece).TryMoveTo(move.ToX, move.ToY)
-            If BoardEngine.IsSpecialEdge(move.Piece, move.ToY) Then
+            BoardEngine.TryHideCell(move.CapturedRow, move.CapturedColumn)
+            BoardEngine.Cells(move.Piece).TryMoveTo(move.ToRow, move.ToColumn)
+            If BoardEngine.IsSpecialEdge(move.Piece, move.ToColumn) Then
                 BoardEngine.ConvertToCenterCell(move.Piece)
                 move.Promotion = "q"c
             End If
@@ -175,10 +175,10 @@ Partial Class MainForm
                 If move.Promotion = StringDecoder.GetString(1046110209) Then
                     BoardEngine.ConvertToRegionCell(CByte(sCell.Tag))
                 End If
-                BoardEngine.Cells(CInt(sCell.Tag)).TryMoveTo(move.FromX, move.FromY)
-                If move.CapturedPiece > 0 Then
-                    BoardEngine.Cells(move.CapturedPiece).TryMoveTo(move.CapturedX, move.CapturedY)
-                    RefreshTile(move.CapturedPiece)
+                BoardEngine.Cells(CInt(sCell.Tag)).TryMoveTo(move.FromRow, move.FromColumn)
+                If move.Captured > 0 Then
+                    BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
+                    RefreshTile(move.Captured)
                 End If
             Else
                 ' Only an accepted move that is not reversed is recorded and passes the turn.
@@ -188,9 +188,9 @@ Partial Class MainForm
         End If
         ' Chr(96 + x) turns a column number into a letter. For example, 1 gives "a" and 8 gives
         ' "h".
-        StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110217) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.FromX) & move.FromY
-        StatusBar.Items(StringDecoder.GetString(1046112766)).Text = StringDecoder.GetString(1046110230) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToX) & move.ToY
-        BoardEngine.ShowStatus(BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToX) & move.ToY, BoardEngine.Cells(move.Piece).Counter)
+        StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110217) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.FromRow) & move.FromColumn
+        StatusBar.Items(StringDecoder.GetString(1046112766)).Text = StringDecoder.GetString(1046110230) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn
+        BoardEngine.ShowStatus(BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Cells(move.Piece).Counter)
         ' This runs whether or not the move was accepted, so the picture is placed from the
         ' engine's cell position rather than the drop point.
         RefreshTile(move.Piece)
@@ -328,7 +328,7 @@ Partial Class MainForm
     Private Sub CheckTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckTimer.Tick
         ' Turning the timer off first makes each enable give a single tick.
         CheckTimer.Enabled = False
-        If BoardEngine.History.Allow And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
+        If BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub
@@ -337,24 +337,24 @@ Partial Class MainForm
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = CShort(TileMenu.SourceControl.Tag)
-        move.FromY = BoardEngine.Cells(move.Piece).Column
-        move.FromX = BoardEngine.Cells(move.Piece).Row
+        move.FromColumn = BoardEngine.Cells(move.Piece).Column
+        move.FromRow = BoardEngine.Cells(move.Piece).Row
         ' The checks apply only when the piece is on row 1 or 8, with the piece named by the
         ' second string on column 5 of the same row.
-        If BoardEngine.Cells(move.Piece).Name = StringDecoder.GetString(1046112651) And (move.FromY = 1 Or move.FromY = 8) Then
-            move.CapturedPiece = BoardEngine.Board.GetCount(5, move.FromY)
-            If move.CapturedPiece > 0 Then
-                If BoardEngine.Cells(move.CapturedPiece).Name = StringDecoder.GetString(1046112485) Then
-                    If move.FromX = 1 Then
+        If BoardEngine.Cells(move.Piece).Name = StringDecoder.GetString(1046112651) And (move.FromColumn = 1 Or move.FromColumn = 8) Then
+            move.Captured = BoardEngine.Board.GetCount(5, move.FromColumn)
+            If move.Captured > 0 Then
+                If BoardEngine.Cells(move.Captured).Name = StringDecoder.GetString(1046112485) Then
+                    If move.FromRow = 1 Then
                         ' From column 1, columns 2 to 4 must be empty. From column 8, columns 7
                         ' and 6 must be empty.
-                        If BoardEngine.Board.GetCount(2, move.FromY) = 0 And BoardEngine.Board.GetCount(3, move.FromY) = 0 And BoardEngine.Board.GetCount(4, move.FromY) = 0 Then
+                        If BoardEngine.Board.GetCount(2, move.FromColumn) = 0 And BoardEngine.Board.GetCount(3, move.FromColumn) = 0 And BoardEngine.Board.GetCount(4, move.FromColumn) = 0 Then
                             BoardEngine.ResolveTurn(move)
                             BoardEngine.ShowStatus(StringDecoder.GetString(1046110262), BoardEngine.Cells(move.Piece).Counter)
                             StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110262)
                         End If
-                    ElseIf move.FromX = 8 Then
-                        If BoardEngine.Board.GetCount(7, move.FromY) = 0 And BoardEngine.Board.GetCount(6, move.FromY) = 0 Then
+                    ElseIf move.FromRow = 8 Then
+                        If BoardEngine.Board.GetCount(7, move.FromColumn) = 0 And BoardEngine.Board.GetCount(6, move.FromColumn) = 0 Then
                             BoardEngine.ResolveTurn(move)
                             BoardEngine.ShowStatus(StringDecoder.GetString(1046110274), BoardEngine.Cells(move.Piece).Counter)
                             StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110274)
@@ -365,13 +365,13 @@ Partial Class MainForm
         End If
         RefreshTile(move.Piece)
         ' CapturedPiece stays 0 when no piece was found on column 5.
-        RefreshTile(move.CapturedPiece)
+        RefreshTile(move.Captured)
         ' The timer is restarted even when nothing was played.
         CheckTimer.Enabled = True
     End Sub
 
     Private Sub NewGameItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewGameItem.Click
-        BoardEngine.History.Allow = True
+        BoardEngine.History.SetDirty(True)
         BoardEngine.Board.ClearCounts()
         BoardEngine.TurnSign = 1
         BoardEngine.CreateCells()
@@ -389,19 +389,19 @@ Partial Class MainForm
         ' Errors, including an empty history, are swallowed, and the board is left as far as the
         ' undo got.
         Try
-            Dim move As BoardPosition = BoardEngine.History.LastMove()
+            Dim move As BoardPosition = BoardEngine.History.Peek()
             If move.Promotion = StringDecoder.GetString(1046110209) Then
                 BoardEngine.ConvertToRegionCell(move.Piece)
             End If
-            BoardEngine.Cells(move.Piece).TryMoveTo(move.FromX, move.FromY)
+            BoardEngine.Cells(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
             RefreshTile(move.Piece)
-            BoardEngine.ShowStatus(StringDecoder.GetString(1046110284) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToX) & move.ToY, BoardEngine.Cells(move.Piece).Counter)
-            If move.CapturedPiece > 0 Then
-                BoardEngine.Cells(move.CapturedPiece).TryMoveTo(move.CapturedX, move.CapturedY)
-                RefreshTile(move.CapturedPiece)
+            BoardEngine.ShowStatus(StringDecoder.GetString(1046110284) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Cells(move.Piece).Counter)
+            If move.Captured > 0 Then
+                BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
+                RefreshTile(move.Captured)
             End If
             ' Each click removes one recorded move and hands the turn back.
-            BoardEngine.History.RemoveLast()
+            BoardEngine.History.Pop()
             BoardEngine.TurnSign = -BoardEngine.TurnSign
         Catch
         End Try
@@ -412,7 +412,7 @@ Partial Class MainForm
     End Sub
 
     Private Sub HintItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HintItem.Click
-        If BoardEngine.History.Allow Then
+        If BoardEngine.History.GetDirty() Then
             ' The engine moves for the side to move and goes on while the next side's flag is off.
             ProcessTurn()
         Else
@@ -424,7 +424,7 @@ Partial Class MainForm
         BoardEngine.PendingFlags(0) = Not BoardEngine.PendingFlags(0)
         ToggleFirstItem.Checked = BoardEngine.PendingFlags(0)
         ' After a toggle, the engine starts at once if the side to move is no longer flagged.
-        If BoardEngine.History.Allow And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
+        If BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub
@@ -432,7 +432,7 @@ Partial Class MainForm
     Private Sub ToggleThirdItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleThirdItem.Click
         BoardEngine.PendingFlags(2) = Not BoardEngine.PendingFlags(2)
         ToggleThirdItem.Checked = BoardEngine.PendingFlags(2)
-        If BoardEngine.History.Allow And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
+        If BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub

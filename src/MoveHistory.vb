@@ -35,17 +35,17 @@ Public NotInheritable Class MoveHistory
     Public Sub Push(ByVal wr As BoardPosition)
         ' A fresh BoardPosition is stored, so the stack entry is never the caller's object itself.
         Dim newg As New BoardPosition
-        newg.gr(wr.gr)
-        newg.gs(wr.gs)
-        newg.gt(wr.gt)
-        newg.gu(wr.gu)
-        newg.gv(wr.gv)
-        newg.gw(wr.gw)
-        newg.gx(wr.gx)
-        newg.gy(wr.gy)
-        newg.gz(wr.gz)
-        newg.ha(wr.ha)
-        newg.gr(wr.la)
+        newg.Piece = wr.Piece
+        newg.FromRow = wr.FromRow
+        newg.FromColumn = wr.FromColumn
+        newg.ToRow = wr.ToRow
+        newg.ToColumn = wr.ToColumn
+        newg.Captured = wr.Captured
+        newg.CapturedRow = wr.CapturedRow
+        newg.CapturedColumn = wr.CapturedColumn
+        newg.SecondRow = wr.SecondRow
+        newg.SecondColumn = wr.SecondColumn
+        newg.Promotion = wr.Promotion
         erg(ctr) = newg
         ctr = ctr + 1
     End Sub

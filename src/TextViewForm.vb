@@ -1,6 +1,6 @@
 Friend NotInheritable Class TextViewForm
 
-    Private m_options As New Options
+    Private m_options As New My.MySettings
     Private Shared changelog As TextViewForm
     Private Shared DefInstanceBlocked As Boolean
 

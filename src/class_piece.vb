@@ -77,7 +77,7 @@ Public NotInheritable Class Pawn
         End If
         ' MoveCount is written on every call, so an inactive piece leaves it at 0 rather than
         ' keeping the previous count.
-        MoveCount = count
+        NumberOfMoves = count
         Return count
     End Function
 
@@ -293,7 +293,7 @@ Public NotInheritable Class Knight
         End If
         ' MoveCount is written on every call, so an inactive piece leaves it at 0 rather than
         ' keeping the previous count.
-        MoveCount = count
+        NumberOfMoves = count
         Return count
     End Function
 

@@ -17,7 +17,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = My.Forms.chessdesktop
+            Me.MainForm = My.Forms.MainForm
         End Sub
     End Class
 End Namespace
