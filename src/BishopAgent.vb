@@ -136,7 +136,7 @@ Public NotInheritable Class BishopAgent
             End While
 
         End If
-        Me.GetMoveRow(ctr)
+        Me.NumberOfMoves = ctr
         Return ctr
     End Function
 

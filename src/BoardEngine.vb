@@ -60,8 +60,8 @@ Partial Module BoardEngine
 		My.Forms.MainForm.RefreshTile(MovedFigure.Piece)
 
 		' Chr(96 + row) turns rows 1 to 8 into letters a to h, so row 5, column 2 shows as "e2".
-		My.Forms.MainForm.StatusBar.Items("StatusLabelOne").Text = "Zug von: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.FromRow) & MovedFigure.FromColumn
-		My.Forms.MainForm.StatusBar.Items("StatusLabelTwo").Text = "Nach: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn
+		My.Forms.MainForm.StatusLabelOne.Text = "Zug von: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.FromRow) & MovedFigure.FromColumn
+		My.Forms.MainForm.StatusLabelTwo.Text = "Nach: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn
 		ShowStatus(Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn, Cells(MovedFigure.Piece).Counter)
 
 		HasAdjacentMine(-TurnSign)
@@ -269,7 +269,7 @@ Partial Module BoardEngine
 					For j = 1 To Count
 						Board.SaveSnapshot()
 						TryRevealCell(Cells(i).GetMoveRow(j), Cells(i).GetMoveColumn(j))
-						Cells(i).GetMoveColumn(j)
+						Cells(i).SelectMove(j)
 						Value = ScoreMove(TurnSign)
 						If HasAdjacentMine(-TurnSign) Then
 							Value = Value + 1
@@ -375,9 +375,9 @@ Partial Module BoardEngine
 	End Function
 
 	Public Function IsSpecialEdge(ByVal Piece As Byte, ByVal Y As Byte) As Boolean
-		' Pieces other than "Pawn" get the default False. Pawns start in columns 2 and 7, so
+		' Pieces other than pawns get the default False. Pawns start in columns 2 and 7, so
 		' columns 1 and 8 are the far ends.
-		If Cells(Piece).Name = "Pawn" Then
+		If Cells(Piece).Name = Labels.PrimaryText Then
 			If Y = 1 Or Y = 8 Then
 				IsSpecialEdge = True
 			Else

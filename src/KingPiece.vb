@@ -7,7 +7,7 @@ Public NotInheritable Class KingPiece
     Inherits ChessPiece
 
     Public Sub New()
-        MyBase.New("в", 10)
+        MyBase.New("", 10)
     End Sub
 
     ''' <summary>

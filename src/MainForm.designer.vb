@@ -309,7 +309,7 @@ Partial Class MainForm
         '
         'TileC1R1
         '
-        Me.TileC1R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC1R1.BackColor = System.Drawing.Color.Black
         Me.TileC1R1.ContextMenuStrip = Me.TileMenu
         Me.TileC1R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC1R1.ErrorImage = Nothing
@@ -327,7 +327,7 @@ Partial Class MainForm
         '
         'TileC8R1
         '
-        Me.TileC8R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC8R1.BackColor = System.Drawing.Color.Black
         Me.TileC8R1.ContextMenuStrip = Me.TileMenu
         Me.TileC8R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC8R1.ErrorImage = Nothing
@@ -345,7 +345,7 @@ Partial Class MainForm
         '
         'TileC7R1
         '
-        Me.TileC7R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC7R1.BackColor = System.Drawing.Color.Black
         Me.TileC7R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC7R1.ErrorImage = Nothing
         Me.TileC7R1.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -362,7 +362,7 @@ Partial Class MainForm
         '
         'TileC6R1
         '
-        Me.TileC6R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC6R1.BackColor = System.Drawing.Color.Black
         Me.TileC6R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC6R1.ErrorImage = Nothing
         Me.TileC6R1.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -379,7 +379,7 @@ Partial Class MainForm
         '
         'TileC5R1
         '
-        Me.TileC5R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC5R1.BackColor = System.Drawing.Color.Black
         Me.TileC5R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC5R1.ErrorImage = Nothing
         Me.TileC5R1.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -396,7 +396,7 @@ Partial Class MainForm
         '
         'TileC4R1
         '
-        Me.TileC4R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC4R1.BackColor = System.Drawing.Color.Black
         Me.TileC4R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC4R1.ErrorImage = Nothing
         Me.TileC4R1.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -413,7 +413,7 @@ Partial Class MainForm
         '
         'TileC3R1
         '
-        Me.TileC3R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC3R1.BackColor = System.Drawing.Color.Black
         Me.TileC3R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC3R1.ErrorImage = Nothing
         Me.TileC3R1.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -430,7 +430,7 @@ Partial Class MainForm
         '
         'TileC2R1
         '
-        Me.TileC2R1.BackColor = System.Drawing.Color.Transparent
+        Me.TileC2R1.BackColor = System.Drawing.Color.Black
         Me.TileC2R1.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC2R1.ErrorImage = Nothing
         Me.TileC2R1.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -447,7 +447,7 @@ Partial Class MainForm
         '
         'TileC8R2
         '
-        Me.TileC8R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC8R2.BackColor = System.Drawing.Color.Black
         Me.TileC8R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC8R2.ErrorImage = Nothing
         Me.TileC8R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -465,7 +465,7 @@ Partial Class MainForm
         '
         'TileC7R2
         '
-        Me.TileC7R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC7R2.BackColor = System.Drawing.Color.Black
         Me.TileC7R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC7R2.ErrorImage = Nothing
         Me.TileC7R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -483,7 +483,7 @@ Partial Class MainForm
         '
         'TileC6R2
         '
-        Me.TileC6R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC6R2.BackColor = System.Drawing.Color.Black
         Me.TileC6R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC6R2.ErrorImage = Nothing
         Me.TileC6R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -501,7 +501,7 @@ Partial Class MainForm
         '
         'TileC5R2
         '
-        Me.TileC5R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC5R2.BackColor = System.Drawing.Color.Black
         Me.TileC5R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC5R2.ErrorImage = Nothing
         Me.TileC5R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -519,7 +519,7 @@ Partial Class MainForm
         '
         'TileC4R2
         '
-        Me.TileC4R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC4R2.BackColor = System.Drawing.Color.Black
         Me.TileC4R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC4R2.ErrorImage = Nothing
         Me.TileC4R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -537,7 +537,7 @@ Partial Class MainForm
         '
         'TileC3R2
         '
-        Me.TileC3R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC3R2.BackColor = System.Drawing.Color.Black
         Me.TileC3R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC3R2.ErrorImage = Nothing
         Me.TileC3R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -555,7 +555,7 @@ Partial Class MainForm
         '
         'TileC2R2
         '
-        Me.TileC2R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC2R2.BackColor = System.Drawing.Color.Black
         Me.TileC2R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC2R2.ErrorImage = Nothing
         Me.TileC2R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -573,7 +573,7 @@ Partial Class MainForm
         '
         'TileC1R2
         '
-        Me.TileC1R2.BackColor = System.Drawing.Color.Transparent
+        Me.TileC1R2.BackColor = System.Drawing.Color.Black
         Me.TileC1R2.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC1R2.ErrorImage = Nothing
         Me.TileC1R2.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -591,7 +591,7 @@ Partial Class MainForm
         '
         'TileC8R7
         '
-        Me.TileC8R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC8R7.BackColor = System.Drawing.Color.White
         Me.TileC8R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC8R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC8R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -607,7 +607,7 @@ Partial Class MainForm
         '
         'TileC7R7
         '
-        Me.TileC7R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC7R7.BackColor = System.Drawing.Color.White
         Me.TileC7R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC7R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC7R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -623,7 +623,7 @@ Partial Class MainForm
         '
         'TileC6R7
         '
-        Me.TileC6R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC6R7.BackColor = System.Drawing.Color.White
         Me.TileC6R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC6R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC6R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -639,7 +639,7 @@ Partial Class MainForm
         '
         'TileC5R7
         '
-        Me.TileC5R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC5R7.BackColor = System.Drawing.Color.White
         Me.TileC5R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC5R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC5R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -655,7 +655,7 @@ Partial Class MainForm
         '
         'TileC4R7
         '
-        Me.TileC4R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC4R7.BackColor = System.Drawing.Color.White
         Me.TileC4R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC4R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC4R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -671,7 +671,7 @@ Partial Class MainForm
         '
         'TileC3R7
         '
-        Me.TileC3R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC3R7.BackColor = System.Drawing.Color.White
         Me.TileC3R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC3R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC3R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -687,7 +687,7 @@ Partial Class MainForm
         '
         'TileC2R7
         '
-        Me.TileC2R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC2R7.BackColor = System.Drawing.Color.White
         Me.TileC2R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC2R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC2R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -703,7 +703,7 @@ Partial Class MainForm
         '
         'TileC1R7
         '
-        Me.TileC1R7.BackColor = System.Drawing.Color.Transparent
+        Me.TileC1R7.BackColor = System.Drawing.Color.White
         Me.TileC1R7.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC1R7.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC1R7.ForeColor = System.Drawing.SystemColors.WindowText
@@ -719,7 +719,7 @@ Partial Class MainForm
         '
         'TileC8R8
         '
-        Me.TileC8R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC8R8.BackColor = System.Drawing.Color.White
         Me.TileC8R8.ContextMenuStrip = Me.TileMenu
         Me.TileC8R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC8R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -736,7 +736,7 @@ Partial Class MainForm
         '
         'TileC1R8
         '
-        Me.TileC1R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC1R8.BackColor = System.Drawing.Color.White
         Me.TileC1R8.ContextMenuStrip = Me.TileMenu
         Me.TileC1R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC1R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -753,7 +753,7 @@ Partial Class MainForm
         '
         'TileC5R8
         '
-        Me.TileC5R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC5R8.BackColor = System.Drawing.Color.White
         Me.TileC5R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC5R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC5R8.ForeColor = System.Drawing.SystemColors.WindowText
@@ -769,7 +769,7 @@ Partial Class MainForm
         '
         'TileC4R8
         '
-        Me.TileC4R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC4R8.BackColor = System.Drawing.Color.White
         Me.TileC4R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC4R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC4R8.ForeColor = System.Drawing.SystemColors.WindowText
@@ -785,7 +785,7 @@ Partial Class MainForm
         '
         'TileC6R8
         '
-        Me.TileC6R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC6R8.BackColor = System.Drawing.Color.White
         Me.TileC6R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC6R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC6R8.ForeColor = System.Drawing.SystemColors.WindowText
@@ -801,7 +801,7 @@ Partial Class MainForm
         '
         'TileC3R8
         '
-        Me.TileC3R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC3R8.BackColor = System.Drawing.Color.White
         Me.TileC3R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC3R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC3R8.ForeColor = System.Drawing.SystemColors.WindowText
@@ -817,7 +817,7 @@ Partial Class MainForm
         '
         'TileC7R8
         '
-        Me.TileC7R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC7R8.BackColor = System.Drawing.Color.White
         Me.TileC7R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC7R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC7R8.ForeColor = System.Drawing.SystemColors.WindowText
@@ -833,7 +833,7 @@ Partial Class MainForm
         '
         'TileC2R8
         '
-        Me.TileC2R8.BackColor = System.Drawing.Color.Transparent
+        Me.TileC2R8.BackColor = System.Drawing.Color.White
         Me.TileC2R8.Cursor = System.Windows.Forms.Cursors.Default
         Me.TileC2R8.Font = New System.Drawing.Font(StringDecoder.GetString(1046113317), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TileC2R8.ForeColor = System.Drawing.SystemColors.WindowText

@@ -148,9 +148,9 @@ Partial Class MainForm
     Private Sub MoveCell(ByRef sCell As Control, ByRef offsetX As Single, ByRef offsetY As Single)
         Dim move As New BoardPosition
         move.Reset()
-        move.Piece = CShort(sCell.Tag)
-        move.FromRow = BoardEngine.Cells(CInt(sCell.Tag)).Row
-        move.FromColumn = BoardEngine.Cells(CInt(sCell.Tag)).Column
+        move.Piece = Array.IndexOf(BoardEngine.Pictures, sCell)
+        move.FromRow = BoardEngine.Cells(move.Piece).Row
+        move.FromColumn = BoardEngine.Cells(move.Piece).Column
         ' offsetX and offsetY are the mouse position inside the dragged tile. Adding them to the
         ' tile's position gives the drop point in form coordinates.
         move.ToRow = ColumnFromX(sCell.Left + offsetX)
@@ -173,9 +173,9 @@ Partial Class MainForm
             If BoardEngine.HasAdjacentMine(BoardEngine.TurnSign) Then
                 MsgBox(StringDecoder.GetString(1046114227))
                 If move.Promotion = StringDecoder.GetString(1046110209) Then
-                    BoardEngine.ConvertToRegionCell(CByte(sCell.Tag))
+                    BoardEngine.ConvertToRegionCell(move.Piece)
                 End If
-                BoardEngine.Cells(CInt(sCell.Tag)).TryMoveTo(move.FromRow, move.FromColumn)
+                BoardEngine.Cells(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
                 If move.Captured > 0 Then
                     BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
                     RefreshTile(move.Captured)
@@ -336,7 +336,7 @@ Partial Class MainForm
     Private Sub TileMarkItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TileMarkItem.Click
         Dim move As New BoardPosition
         move.Reset()
-        move.Piece = CShort(TileMenu.SourceControl.Tag)
+        move.Piece = Array.IndexOf(BoardEngine.Pictures, TileMenu.SourceControl)
         move.FromColumn = BoardEngine.Cells(move.Piece).Column
         move.FromRow = BoardEngine.Cells(move.Piece).Row
         ' The checks apply only when the piece is on row 1 or 8, with the piece named by the
