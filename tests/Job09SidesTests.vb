@@ -1,0 +1,21 @@
+Public Class Job09SidesTests
+
+    <Fact>
+    Public Sub HandingWhiteToTheEngineMakesItMoveAtOnceAndStopAtBlack()
+        Dim form As MainForm = Game.NewGame()
+        Dim before As Integer = BoardEngine.History.GetCount()
+
+        form.ToggleFirstItem.PerformClick()
+        Assert.True(BoardEngine.PendingFlags(0))
+        Assert.True(form.ToggleFirstItem.Checked)
+        Assert.Equal(before, BoardEngine.History.GetCount())
+
+        form.ToggleThirdItem.PerformClick()
+        Assert.False(BoardEngine.PendingFlags(2))
+        Assert.False(form.ToggleThirdItem.Checked)
+        Assert.Equal(before + 1, BoardEngine.History.GetCount())
+        Assert.InRange(CInt(BoardEngine.History.Peek().Piece), 1, 16)
+        Assert.Equal(-1, BoardEngine.TurnSign)
+    End Sub
+
+End Class

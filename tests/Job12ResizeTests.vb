@@ -1,0 +1,19 @@
+Public Class Job12ResizeTests
+
+    <Fact>
+    Public Sub AfterAResizeTheTilesStandOnTheirSquaresAtTheNewSize()
+        Dim form As MainForm = Game.NewGame()
+        form.Size = New Drawing.Size(400, 416)
+
+        GetType(Form).GetMethod("OnResizeEnd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {EventArgs.Empty})
+
+        Assert.Equal(CInt(form.Width / 10), BoardEngine.CellCount)
+        Assert.Equal(CInt(form.Height / 13), BoardEngine.MineCount)
+        Assert.Equal(BoardEngine.CellCount, BoardEngine.Pictures(1).Width)
+        Assert.Equal(BoardEngine.MineCount, BoardEngine.Pictures(1).Height)
+        For i As Integer = 1 To 32
+            Game.AssertTileOn(i, (i - 1) Mod 8 + 1, New Integer() {1, 2, 7, 8}((i - 1) \ 8))
+        Next
+    End Sub
+
+End Class
