@@ -15,36 +15,11 @@ Public NotInheritable Class CenterCell
 
     ''' <summary>
     ''' Each line runs until the board edge or the first piece. An empty cell is added with flag 1,
-    ''' an enemy piece (GetCell returns minus Counter) with flag 2 and ends the line; an own piece
-    ''' just ends it. A queen has at most 27 moves.
+    ''' an enemy piece (GetCell returns minus Counter) with flag 2. A queen has at most 27 moves.
     ''' </summary>
     Public Overrides Function GenerateMoves() As Byte
-        Dim count As Byte = 0
-        Dim line As Integer
-        Dim x, y, returned As Short
-
-        If IsActive Then
-            For line = 0 To 7
-                x = Row
-                y = Column
-                Do
-                    x += RowStep(line)
-                    y += ColumnStep(line)
-                    If x < 1 Or x > 8 Or y < 1 Or y > 8 Then Exit Do
-                    returned = BoardState.GetCell(x, y, Counter)
-                    If returned = 0 Or returned = -Counter Then
-                        count += 1
-                        SetMoveRow(count, CByte(x))
-                        SetMoveColumn(count, CByte(y))
-                        SetMoveFlag(count, If(returned = 0, CByte(1), CByte(2)))
-                    End If
-                    If returned <> 0 Then Exit Do
-                Loop
-            Next
-        End If
-
-        NumberOfMoves = count
-        Return count
+        NumberOfMoves = WalkLines(False)
+        Return NumberOfMoves
     End Function
 
     ''' <summary>
@@ -52,6 +27,14 @@ Public NotInheritable Class CenterCell
     ''' returns Counter), the pieces this queen guards. At most one per line, so at most 8.
     ''' </summary>
     Public Overrides Function GenerateCaptures() As Byte
+        Return WalkLines(True)
+    End Function
+
+    ''' <summary>
+    ''' Walks the eight lines from the queen's square, each up to the edge or the first piece, and
+    ''' fills the capture slots (guarded own pieces) or the move slots. Returns the count.
+    ''' </summary>
+    Private Function WalkLines(ByVal captures As Boolean) As Byte
         Dim count As Byte = 0
         Dim line As Integer
         Dim x, y, returned As Short
@@ -65,13 +48,17 @@ Public NotInheritable Class CenterCell
                     y += ColumnStep(line)
                     If x < 1 Or x > 8 Or y < 1 Or y > 8 Then Exit Do
                     returned = BoardState.GetCell(x, y, Counter)
-                    If returned = Counter Then
+                    If captures And returned = Counter Then
                         count += 1
                         SetCaptureRow(count, CByte(x))
                         SetCaptureColumn(count, CByte(y))
+                    ElseIf Not captures And returned <> Counter Then
+                        count += 1
+                        SetMoveRow(count, CByte(x))
+                        SetMoveColumn(count, CByte(y))
+                        SetMoveFlag(count, If(returned = 0, CByte(1), CByte(2)))
                     End If
-                    If returned <> 0 Then Exit Do
-                Loop
+                Loop Until returned <> 0
             Next
         End If
 
