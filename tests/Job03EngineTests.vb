@@ -61,11 +61,14 @@ Public Class Job03EngineTests
         Dim piece, move As Byte
 
         ' Mate: Black king h8, White queen g7 guarded by the White king f6.
-        Game.Position(29, 8, 8, 4, 7, 7, 5, 6, 6)
+        Dim form As MainForm = Game.Position(29, 8, 8, 4, 7, 7, 5, 6, 6)
         BoardEngine.TurnSign = -1
         BoardEngine.FindBestMove(piece, move)
         Assert.Equal(0, CInt(piece))
         Assert.True(BoardEngine.HasAdjacentMine(-1))
+        ' ProcessTurn says so and stops the game.
+        Assert.True(Game.ClosingMessageBox(Sub() form.ProcessTurn()))
+        Assert.False(BoardEngine.History.GetDirty())
 
         ' Stalemate: Black king h8, White queen f7, White king a1.
         Game.Position(29, 8, 8, 4, 6, 7, 5, 1, 1)
