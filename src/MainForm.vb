@@ -63,7 +63,7 @@ Partial Class MainForm
 
         Do
             Call BoardEngine.FindBestMove(GameNum, i)
-            ' A result outside 1..32 means the engine found no move. Clearing History.GetDirty() ends
+            ' A result outside 1..32 means the engine found no move. Clearing History's flag ends
             ' this loop and blocks further engine turns until a new game.
             If GameNum < 1 Or GameNum > 32 Then
                 If BoardEngine.HasAdjacentMine(BoardEngine.TurnSign) Then
