@@ -76,6 +76,13 @@ Friend Module Game
         Return shown
     End Function
 
+    ''' <summary>Each of the 32 pieces stands on its start square, its tile drawn there.</summary>
+    Sub AssertStartSquares()
+        For i As Integer = 1 To 32
+            AssertTileOn(i, (i - 1) Mod 8 + 1, New Integer() {1, 2, 7, 8}((i - 1) \ 8))
+        Next
+    End Sub
+
     ''' <summary>Piece i stands on the square (file, rank) and its tile is drawn there.</summary>
     Sub AssertTileOn(ByVal i As Integer, ByVal file As Integer, ByVal rank As Integer)
         Assert.True(BoardEngine.Cells(i).IsActive)

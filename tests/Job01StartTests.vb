@@ -9,11 +9,9 @@ Public Class Job01StartTests
         Assert.IsType(Of CenterCell)(BoardEngine.Cells(28))
         Assert.Same(form.TileC5R8, BoardEngine.Pictures(5))
         Assert.Same(form.TileC4R1, BoardEngine.Pictures(28))
+        Game.AssertStartSquares()
         For i As Integer = 1 To 32
-            Dim file As Integer = (i - 1) Mod 8 + 1
-            Dim rank As Integer = New Integer() {1, 2, 7, 8}((i - 1) \ 8)
-            Assert.Equal(i, BoardEngine.Board.GetCount(CByte(file), CByte(rank)))
-            Game.AssertTileOn(i, file, rank)
+            Assert.Equal(i, BoardEngine.Board.GetCount(BoardEngine.Cells(i).Row, BoardEngine.Cells(i).Column))
         Next
         Assert.Contains(StringDecoder.GetString(1046114217), TextViewForm.GetInstance().Display.Text)
     End Sub

@@ -16,9 +16,7 @@ Public Class Job07NewGameTests
             Next
         Next
         Assert.Equal(32, occupied)
-        For i As Integer = 1 To 32
-            Game.AssertTileOn(i, (i - 1) Mod 8 + 1, New Integer() {1, 2, 7, 8}((i - 1) \ 8))
-        Next
+        Game.AssertStartSquares()
         Assert.Equal(1, BoardEngine.TurnSign)
     End Sub
 

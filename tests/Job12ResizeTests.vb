@@ -11,9 +11,7 @@ Public Class Job12ResizeTests
         Assert.Equal(CInt(form.Height / 13), BoardEngine.MineCount)
         Assert.Equal(BoardEngine.CellCount, BoardEngine.Pictures(1).Width)
         Assert.Equal(BoardEngine.MineCount, BoardEngine.Pictures(1).Height)
-        For i As Integer = 1 To 32
-            Game.AssertTileOn(i, (i - 1) Mod 8 + 1, New Integer() {1, 2, 7, 8}((i - 1) \ 8))
-        Next
+        Game.AssertStartSquares()
     End Sub
 
 End Class
