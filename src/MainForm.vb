@@ -153,13 +153,18 @@ Partial Class MainForm
         move.FromColumn = BoardEngine.Cells(move.Piece).Column
         ' offsetX and offsetY are the mouse position inside the dragged tile. Adding them to the
         ' tile's position gives the drop point in form coordinates.
-        move.ToRow = ColumnFromX(sCell.Left + offsetX)
-        move.ToColumn = RowFromY(sCell.Top + offsetY)
-        move.Captured = BoardEngine.Board.GetCount(move.ToRow, move.ToColumn)
-        If move.Captured > 0 Then
-            move.CapturedRow = move.ToRow
-            move.CapturedColumn = move.ToColumn
-        End If
+        ' A drop off the board fails here; the square stays as far as it got, off the board or
+        ' unset, so IsMoveValid refuses it.
+        Try
+            move.ToRow = ColumnFromX(sCell.Left + offsetX)
+            move.ToColumn = RowFromY(sCell.Top + offsetY)
+            move.Captured = BoardEngine.Board.GetCount(move.ToRow, move.ToColumn)
+            If move.Captured > 0 Then
+                move.CapturedRow = move.ToRow
+                move.CapturedColumn = move.ToColumn
+            End If
+        Catch
+        End Try
         If BoardEngine.IsMoveValid(move) Then
             ' The target piece is hidden before the mover lands on its cell.
             BoardEngine.TryHideCell(move.CapturedRow, move.CapturedColumn)
@@ -364,7 +369,7 @@ Partial Class MainForm
             End If
         End If
         RefreshTile(move.Piece)
-        ' CapturedPiece stays 0 when no piece was found on column 5.
+        ' Captured stays 0 when no piece was found on column 5.
         RefreshTile(move.Captured)
         ' The timer is restarted even when nothing was played.
         CheckTimer.Enabled = True

@@ -24,6 +24,8 @@ Public Class Job02MoveTests
 
         Game.Drag(21, 5, 5)     ' Black's e7 pawn on White's turn
         Game.Drag(13, 0, 4)     ' off the board, left of file a
+        Game.Drag(13, 9, 4)     ' right of file h
+        Game.Drag(13, 5, -1)    ' below the board's margin
         Game.Drag(1, 2, 1)      ' the a1 rook onto its own knight
 
         Game.AssertTileOn(21, 5, 7)
