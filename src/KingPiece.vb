@@ -154,7 +154,7 @@ Public NotInheritable Class KingPiece
                 End If
             End If
         End If
-        ' MoveCount is overwritten on every call, so an inactive piece resets it to 0 rather than
+        ' NumberOfMoves is overwritten on every call, so an inactive piece resets it to 0 rather than
         ' keeping the last list.
         NumberOfMoves = count
         Return count
@@ -255,7 +255,7 @@ Public NotInheritable Class KingPiece
                 End If
             End If
         End If
-        ' Unlike GenerateMoves, this does not store the count in MoveCount. The return value is
+        ' Unlike GenerateMoves, this does not store the count in NumberOfMoves. The return value is
         ' the only record of how many capture slots are filled.
         Return count
     End Function

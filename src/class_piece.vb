@@ -75,7 +75,7 @@ Public NotInheritable Class Pawn
             End If
 
         End If
-        ' MoveCount is written on every call, so an inactive piece leaves it at 0 rather than
+        ' NumberOfMoves is written on every call, so an inactive piece leaves it at 0 rather than
         ' keeping the previous count.
         NumberOfMoves = count
         Return count
@@ -83,7 +83,7 @@ Public NotInheritable Class Pawn
 
     ''' <summary>
     ''' Lists the diagonal squares that hold a friendly piece (GetCell equals Counter), which are
-    ''' the pieces this pawn protects. It does not change MoveCount.
+    ''' the pieces this pawn protects. It does not change NumberOfMoves.
     ''' </summary>
     Public Overrides Function GenerateCaptures() As Byte
         Dim count As Byte = 0
@@ -291,7 +291,7 @@ Public NotInheritable Class Knight
             End If
 
         End If
-        ' MoveCount is written on every call, so an inactive piece leaves it at 0 rather than
+        ' NumberOfMoves is written on every call, so an inactive piece leaves it at 0 rather than
         ' keeping the previous count.
         NumberOfMoves = count
         Return count
@@ -299,7 +299,7 @@ Public NotInheritable Class Knight
 
     ''' <summary>
     ''' Uses the same eight offsets as GenerateMoves but keeps only the squares of friendly pieces,
-    ''' which are the squares this knight protects. It does not change MoveCount.
+    ''' which are the squares this knight protects. It does not change NumberOfMoves.
     ''' </summary>
     Public Overrides Function GenerateCaptures() As Byte
         Dim count As Byte = 0
