@@ -216,6 +216,7 @@ Public Class ChessPiece
         'Verifie le nombre d'element dans le tableau.
         If Value_d > mnumberofsubpossibilities Then
             MsgBox("Valeur " & CStr(Value_d) & " out ofindex. Only " & CStr(mnumberofsubpossibilities))
+            Exit Function
         End If
 
         ' The old cell must be cleared before the position changes; after the assignments below,

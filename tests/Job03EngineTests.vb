@@ -89,4 +89,20 @@ Public Class Job03EngineTests
         Assert.False(BoardEngine.HasAdjacentMine(-1))
     End Sub
 
+    <Fact>
+    Public Sub SelectMoveRefusesAnIndexPastTheGeneratedMoves()
+        ' White rook h1, White king e1, Black king e8.
+        Game.Position(8, 8, 1, 5, 5, 1, 29, 5, 8)
+        Dim rook As ChessPiece = BoardEngine.Cells(8)
+        Dim past As Byte = rook.GenerateMoves() + 1
+        Dim selected As Boolean = True
+
+        Assert.True(Game.ClosingMessageBox(Sub() selected = rook.SelectMove(past)))
+
+        Assert.False(selected)
+        Assert.Equal(8, BoardEngine.Board.GetCount(8, 1))
+        Assert.Equal(8, CInt(rook.Row))
+        Assert.Equal(1, CInt(rook.Column))
+    End Sub
+
 End Class
