@@ -37,7 +37,7 @@ Public NotInheritable Class Pawn
 
                 ' With Counter 1, a pawn on Row 4, Column 2 gets (4,3) and then (4,4) when both
                 ' squares are empty.
-                If (Me.Column = 2 And Me.Counter = 1) Or (Me.Column = 7) Then
+                If (Me.Column = 2 And Me.Counter = 1) Or (Me.Column = 7 And Me.Counter = -1) Then
                     y = Me.Column + 2 * Me.Counter
                     action = BoardState.GetCell(x, y, Me.Counter)
 
