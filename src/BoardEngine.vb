@@ -422,7 +422,7 @@ Partial Module BoardEngine
 	End Sub
 
 	Public Sub ConvertToCenterCell(ByVal Piece As Byte)
-		Dim NewCell As New CenterCell
+		Dim NewCell As New Queen
 
 		NewCell.Counter = Cells(Piece).Counter
 		NewCell.Phase = Piece
@@ -499,13 +499,13 @@ Partial Module BoardEngine
 					Cells(Y).TryMoveTo(2, 1)
 					Pictures(2) = My.Forms.MainForm.TileC2R8
 				Case 3
-					Cells(Y) = New BishopAgent
+					Cells(Y) = New Bishop
 					Cells(Y).Counter = 1
 					Cells(Y).Phase = Y
 					Cells(Y).TryMoveTo(3, 1)
 					Pictures(3) = My.Forms.MainForm.TileC3R8
 				Case 4
-					Cells(Y) = New CenterCell
+					Cells(Y) = New Queen
 					Cells(Y).Counter = 1
 					Cells(Y).Phase = Y
 					Cells(Y).TryMoveTo(4, 1)
@@ -517,7 +517,7 @@ Partial Module BoardEngine
 					Cells(Y).TryMoveTo(5, 1)
 					Pictures(5) = My.Forms.MainForm.TileC5R8
 				Case 6
-					Cells(Y) = New BishopAgent
+					Cells(Y) = New Bishop
 					Cells(Y).Counter = 1
 					Cells(Y).Phase = Y
 					Cells(Y).TryMoveTo(6, 1)
@@ -576,13 +576,13 @@ Partial Module BoardEngine
 					Cells(Y).TryMoveTo(2, 8)
 					Pictures(26) = My.Forms.MainForm.TileC2R1
 				Case 27
-					Cells(Y) = New BishopAgent
+					Cells(Y) = New Bishop
 					Cells(Y).Counter = -1
 					Cells(Y).Phase = Y
 					Cells(Y).TryMoveTo(3, 8)
 					Pictures(27) = My.Forms.MainForm.TileC3R1
 				Case 28
-					Cells(Y) = New CenterCell
+					Cells(Y) = New Queen
 					Cells(Y).Counter = -1
 					Cells(Y).Phase = Y
 					Cells(Y).TryMoveTo(4, 8)
@@ -594,7 +594,7 @@ Partial Module BoardEngine
 					Cells(Y).TryMoveTo(5, 8)
 					Pictures(29) = My.Forms.MainForm.TileC5R1
 				Case 30
-					Cells(Y) = New BishopAgent
+					Cells(Y) = New Bishop
 					Cells(Y).Counter = -1
 					Cells(Y).Phase = Y
 					Cells(Y).TryMoveTo(6, 8)

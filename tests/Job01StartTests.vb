@@ -6,7 +6,7 @@ Public Class Job01StartTests
 
         Assert.Equal(1, BoardEngine.TurnSign)
         Assert.IsType(Of KingPiece)(BoardEngine.Cells(5))
-        Assert.IsType(Of CenterCell)(BoardEngine.Cells(28))
+        Assert.IsType(Of Queen)(BoardEngine.Cells(28))
         Assert.Same(form.TileC5R8, BoardEngine.Pictures(5))
         Assert.Same(form.TileC4R1, BoardEngine.Pictures(28))
         Game.AssertStartSquares()

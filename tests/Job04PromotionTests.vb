@@ -8,7 +8,7 @@ Public Class Job04PromotionTests
         Game.Drag(9, 1, 8)
 
         Dim queen As ChessPiece = BoardEngine.Cells(9)
-        Assert.IsType(Of CenterCell)(queen)
+        Assert.IsType(Of Queen)(queen)
         Assert.Equal(1, CInt(queen.Counter))
         Game.AssertTileOn(9, 1, 8)
         Assert.Equal("q"c, BoardEngine.History.Peek().Promotion)
@@ -35,7 +35,7 @@ Public Class Job04PromotionTests
 
         BoardEngine.PlayCell(17, 1)
 
-        Assert.IsType(Of CenterCell)(BoardEngine.Cells(17))
+        Assert.IsType(Of Queen)(BoardEngine.Cells(17))
         Assert.Equal(-1, CInt(BoardEngine.Cells(17).Counter))
         Game.AssertTileOn(17, 2, 1)
         Assert.Equal("q"c, BoardEngine.History.Peek().Promotion)

@@ -3,7 +3,7 @@
 ''' board edge or at the first occupied square.
 ''' </summary>
 <System.Runtime.InteropServices.ProgId("Bishop_NET.Bishop")> _
-Public NotInheritable Class BishopAgent
+Public NotInheritable Class Bishop
     Inherits ChessPiece
 
     Public Sub New()

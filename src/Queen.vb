@@ -2,7 +2,7 @@
 ''' Represents a queen: the rook's four lines and the bishop's four diagonals.
 ''' </summary>
 <System.Runtime.InteropServices.ProgId("Queen_NET.Queen")>
-Public NotInheritable Class CenterCell
+Public NotInheritable Class Queen
     Inherits ChessPiece
 
     ' Steps along Row and Column: the rook's four lines, then the bishop's four diagonals.
