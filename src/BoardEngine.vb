@@ -3,36 +3,36 @@ Option Explicit On
 
 Partial Module BoardEngine
 
-	Public MineCount As Integer
-	Public LastRow As Short
-	Public LastColumn As Short
-	Public Score As Integer
-	Public Total As Integer
+	Public CellHeight As Integer
+	Public CellWidthTwips As Short
+	Public CellHeightTwips As Short
+	Public BoardHeightTwips As Integer
+	Public BoardHeight As Integer
 	Public Board As Board
 	Public TurnSign As Short
-	'number of figures on board
-	Public CellCount As Integer = 32
-	Public Cells(32) As ChessPiece
+	'width of a board square, in pixels
+	Public CellWidth As Integer = 32
+	Public Pieces(32) As ChessPiece
 	Public Pictures(32) As System.Windows.Forms.PictureBox
 	Public History As New MoveHistory
-	Public PendingFlags(2) As Boolean
+	Public HumanPlays(2) As Boolean
 
 	''' <summary>
 	''' Plays the MoveNumber-th entry of the piece's move list, so GenerateMoves runs first to make
 	''' GetMoveRow and GetMoveColumn refer to the current position.
 	''' </summary>
-	Public Sub PlayCell(ByVal Move As Byte, ByVal MoveNumber As Byte)
+	Public Sub PlayMove(ByVal Move As Byte, ByVal MoveNumber As Byte)
 		Dim MovedFigure As New BoardPosition
 
 		'move initialization
-		Cells(Move).GenerateMoves()
+		Pieces(Move).GenerateMoves()
 		MovedFigure.Piece = Move
-		MovedFigure.FromRow = Cells(Move).Row
-		MovedFigure.FromColumn = Cells(Move).Column
-		MovedFigure.ToRow = Cells(Move).GetMoveRow(MoveNumber)
-		MovedFigure.ToColumn = Cells(Move).GetMoveColumn(MoveNumber)
+		MovedFigure.FromRow = Pieces(Move).Row
+		MovedFigure.FromColumn = Pieces(Move).Column
+		MovedFigure.ToRow = Pieces(Move).GetMoveRow(MoveNumber)
+		MovedFigure.ToColumn = Pieces(Move).GetMoveColumn(MoveNumber)
 
-		' Captured holds the index in Cells of the piece on the target square, or 0 when the
+		' Captured holds the index in Pieces of the piece on the target square, or 0 when the
 		' square is empty.
 		MovedFigure.Captured = Board.GetCount(MovedFigure.ToRow, MovedFigure.ToColumn)
 
@@ -42,16 +42,16 @@ Partial Module BoardEngine
 		End If
 
 		'make move
-		If TryHideCell(MovedFigure.ToRow, MovedFigure.ToColumn) Then
+		If CapturePiece(MovedFigure.ToRow, MovedFigure.ToColumn) Then
 			Beep()
 		End If
 
-		Cells(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
+		Pieces(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
 
-		' The piece keeps its index in Cells and Pictures when replaced, so RefreshTile below
+		' The piece keeps its index in Pieces and Pictures when replaced, so RefreshTile below
 		' redraws the new object.
-		If IsSpecialEdge(MovedFigure.Piece, MovedFigure.ToColumn) Then
-			ConvertToCenterCell(MovedFigure.Piece)
+		If IsPromotion(MovedFigure.Piece, MovedFigure.ToColumn) Then
+			PromoteToQueen(MovedFigure.Piece)
 			MovedFigure.Promotion = "q"c
 		End If
 
@@ -60,11 +60,11 @@ Partial Module BoardEngine
 		My.Forms.MainForm.RefreshTile(MovedFigure.Piece)
 
 		' Chr(96 + row) turns rows 1 to 8 into letters a to h, so row 5, column 2 shows as "e2".
-		My.Forms.MainForm.StatusLabelOne.Text = "Zug von: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.FromRow) & MovedFigure.FromColumn
-		My.Forms.MainForm.StatusLabelTwo.Text = "Nach: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn
-		ShowStatus(Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn, Cells(MovedFigure.Piece).Counter)
+		My.Forms.MainForm.StatusLabelOne.Text = "Zug von: " & Pieces(MovedFigure.Piece).Name & Chr(96 + MovedFigure.FromRow) & MovedFigure.FromColumn
+		My.Forms.MainForm.StatusLabelTwo.Text = "Nach: " & Pieces(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn
+		ShowStatus(Pieces(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn, Pieces(MovedFigure.Piece).Counter)
 
-		HasAdjacentMine(-TurnSign)
+		IsInCheck(-TurnSign)
 	End Sub
 
 	''' <summary>
@@ -72,7 +72,7 @@ Partial Module BoardEngine
 	''' own column. FromRow 1 sends them to rows 4 and 3, any other row to 6 and 7. CapturedRow and
 	''' CapturedColumn hold the second piece's start square for the undo below.
 	''' </summary>
-	Public Sub ResolveTurn(ByVal MovedFigure As BoardPosition)
+	Public Sub Castle(ByVal MovedFigure As BoardPosition)
 		MovedFigure.CapturedRow = 5
 		MovedFigure.CapturedColumn = MovedFigure.FromColumn
 		MovedFigure.ToColumn = MovedFigure.FromColumn
@@ -86,15 +86,15 @@ Partial Module BoardEngine
 			MovedFigure.SecondRow = 7
 		End If
 
-		Cells(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
-		Cells(MovedFigure.Captured).TryMoveTo(MovedFigure.SecondRow, MovedFigure.SecondColumn)
+		Pieces(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
+		Pieces(MovedFigure.Captured).TryMoveTo(MovedFigure.SecondRow, MovedFigure.SecondColumn)
 
 		' If the result is rejected, both pieces go back and nothing is pushed, so the same side
 		' keeps the turn.
-		If HasAdjacentMine(TurnSign) Then
+		If IsInCheck(TurnSign) Then
 			MsgBox("Keine gültige Zugentscheidung", MsgBoxStyle.OkOnly, Nothing)
-			Cells(MovedFigure.Piece).TryMoveTo(MovedFigure.FromRow, MovedFigure.FromColumn)
-			Cells(MovedFigure.Captured).TryMoveTo(MovedFigure.CapturedRow, MovedFigure.CapturedColumn)
+			Pieces(MovedFigure.Piece).TryMoveTo(MovedFigure.FromRow, MovedFigure.FromColumn)
+			Pieces(MovedFigure.Captured).TryMoveTo(MovedFigure.CapturedRow, MovedFigure.CapturedColumn)
 		Else
 			History.Push(MovedFigure)
 			TurnSign = -TurnSign
@@ -105,7 +105,7 @@ Partial Module BoardEngine
 	''' Adds the piece's number of generated moves to Value1 for Color's pieces, otherwise to
 	''' Value2.
 	''' </summary>
-	Public Sub TallyCell(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Short, ByRef Value2 As Short)
+	Public Sub TallyMobility(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Short, ByRef Value2 As Short)
 		Dim FigValue As Short
 
 		FigValue = move.GenerateMoves()
@@ -119,10 +119,10 @@ Partial Module BoardEngine
 	End Sub
 
 	''' <summary>
-	''' Each capture target gets its TargetRow raised by one. TallyColumn later treats a piece with
+	''' Each capture target gets its TargetRow raised by one. TallyUnguarded later treats a piece with
 	''' TargetRow 0 as not attacked.
 	''' </summary>
-	Public Sub TallyRegion(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyGuarded(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim Fig As Byte
 		Dim FigValue As Byte
 		Dim c As Byte
@@ -132,16 +132,16 @@ Partial Module BoardEngine
 
 		For c = 1 To Count
 			Fig = Board.GetCount(move.GetCaptureRow(c), move.GetCaptureColumn(c))
-			FigValue = Cells(Fig).Side
-			Cells(Fig).TargetRow = Cells(Fig).TargetRow + 1
+			FigValue = Pieces(Fig).Side
+			Pieces(Fig).TargetRow = Pieces(Fig).TargetRow + 1
 
-			' A target only adds its value once its TargetColumn is nonzero, which TallyFlagged
+			' A target only adds its value once its TargetColumn is nonzero, which TallyAttacks
 			' raises.
-			If Cells(Fig).TargetColumn = 0 Then
+			If Pieces(Fig).TargetColumn = 0 Then
 				FigValue = 0
 			End If
 
-			If Cells(Fig).Name = vbNullString Then
+			If Pieces(Fig).Name = vbNullString Then
 				FigValue = 0
 			End If
 
@@ -157,7 +157,7 @@ Partial Module BoardEngine
 	''' For Color's pieces a flag-2 move onto a piece adds that piece's Side, times four unless the
 	''' mover's Side is lower. With mover Side 3 and target Side 1 it adds 4.
 	''' </summary>
-	Public Sub TallyFlagged(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyAttacks(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim PiecePos As Byte
 		Dim FigValue As Byte
 		Dim attackingpieces As Byte
@@ -168,10 +168,10 @@ Partial Module BoardEngine
 			For PiecePos = 1 To Count
 				If move.GetMoveFlag(PiecePos) = 2 Then
 					attackingpieces = Board.GetCount(move.GetMoveRow(PiecePos), move.GetMoveColumn(PiecePos))
-					FigValue = Cells(attackingpieces).Side
+					FigValue = Pieces(attackingpieces).Side
 
 					If move.Counter = Color Then
-						If move.Side < Cells(attackingpieces).Side Then
+						If move.Side < Pieces(attackingpieces).Side Then
 							Value1 = Value1 + FigValue
 						Else
 							Value1 = Value1 + FigValue * 4
@@ -190,23 +190,23 @@ Partial Module BoardEngine
 
 	''' <summary>
 	''' Counts pieces with TargetRow 0 at twice their Side. TargetRow is only reset by
-	''' InitializeCells, so TallyRegion must have run for this position first.
+	''' InitializePieces, so TallyGuarded must have run for this position first.
 	''' </summary>
-	Public Sub TallyColumn(ByVal color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyUnguarded(ByVal color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim i As Byte
 
 		For i = 1 To 32
-			If Cells(i).IsActive Then
-				If Cells(i).Counter = color Then
-					If Cells(i).TargetRow = 0 Then
-						If Cells(i).Name <> vbNullString Then
-							Value1 = Value1 + (Cells(i).Side * 2)
+			If Pieces(i).IsActive Then
+				If Pieces(i).Counter = color Then
+					If Pieces(i).TargetRow = 0 Then
+						If Pieces(i).Name <> vbNullString Then
+							Value1 = Value1 + (Pieces(i).Side * 2)
 						End If
 					End If
 				Else
-					If Cells(i).Name <> vbNullString Then
-						If Cells(i).TargetRow = 0 Then
-							Value2 = Value2 + (Cells(i).Side * 2)
+					If Pieces(i).Name <> vbNullString Then
+						If Pieces(i).TargetRow = 0 Then
+							Value2 = Value2 + (Pieces(i).Side * 2)
 						End If
 					End If
 				End If
@@ -214,7 +214,7 @@ Partial Module BoardEngine
 		Next
 	End Sub
 
-	Public Sub TallyLine(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyMaterial(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		If move.Counter = Color Then
 			Value1 = Value1 + (move.Side * 2)
 		Else
@@ -263,29 +263,29 @@ Partial Module BoardEngine
 		End If
 
 		For i = FirstPiece To LastPiece
-			If Cells(i).IsActive Then
-				Count = Cells(i).GenerateMoves()
+			If Pieces(i).IsActive Then
+				Count = Pieces(i).GenerateMoves()
 				If Count > 0 Then
 					For j = 1 To Count
 						Board.SaveSnapshot()
-						TryRevealCell(Cells(i).GetMoveRow(j), Cells(i).GetMoveColumn(j))
-						Cells(i).SelectMove(j)
+						CapturePieceInSearch(Pieces(i).GetMoveRow(j), Pieces(i).GetMoveColumn(j))
+						Pieces(i).SelectMove(j)
 						Value = ScoreMove(TurnSign)
-						If HasAdjacentMine(-TurnSign) Then
+						If IsInCheck(-TurnSign) Then
 							Value = Value + 1
 						End If
-						InCheck = HasAdjacentMine(TurnSign)
+						InCheck = IsInCheck(TurnSign)
 						' Restoring the board does not restore the pieces touched by
-						' TryRevealCell, so InitializeCells rebuilds them from the board and
+						' CapturePieceInSearch, so InitializePieces rebuilds them from the board and
 						' GenerateMoves rebuilds move j.
 						Board.RestoreSnapshot()
-						InitializeCells()
-						Cells(i).GenerateMoves()
-						If Cells(i).GetMoveFlag(j) = 2 Then
+						InitializePieces()
+						Pieces(i).GenerateMoves()
+						If Pieces(i).GetMoveFlag(j) = 2 Then
 							' A capture adds the target's Side squared, so Side 5 adds 25.
-							Value = Value + Cells(Board.GetCount(Cells(i).GetMoveRow(j), Cells(i).GetMoveColumn(j))).Side ^ 2
+							Value = Value + Pieces(Board.GetCount(Pieces(i).GetMoveRow(j), Pieces(i).GetMoveColumn(j))).Side ^ 2
 						End If
-						If IsSpecialEdge(i, Cells(i).GetMoveColumn(j)) Then
+						If IsPromotion(i, Pieces(i).GetMoveColumn(j)) Then
 							Value = Value + 10
 						End If
 						' Moves that leave InCheck set are never chosen. If all are excluded,
@@ -305,7 +305,7 @@ Partial Module BoardEngine
 	''' Color -1 scans pieces 1 to 16, any other value pieces 17 to 32. True when any of their moves
 	''' with a flag above 1 lands on a piece whose Name is empty.
 	''' </summary>
-	Public Function HasAdjacentMine(ByVal Color As Short) As Boolean
+	Public Function IsInCheck(ByVal Color As Short) As Boolean
 		Dim id As Byte
 		Dim pie As Byte
 		Dim i As Byte
@@ -313,7 +313,7 @@ Partial Module BoardEngine
 		Dim CountMovableFigures As Byte
 		Dim b As Byte
 
-		HasAdjacentMine = False
+		IsInCheck = False
 
 		Try
 			If Color = -1 Then
@@ -325,14 +325,14 @@ Partial Module BoardEngine
 			End If
 
 			For id = i To j
-				CountMovableFigures = Cells(id).GenerateMoves()
+				CountMovableFigures = Pieces(id).GenerateMoves()
 
 				If CountMovableFigures > 0 Then
 					For pie = 1 To CountMovableFigures
-						If Cells(id).GetMoveFlag(pie) > 1 Then
-							b = Board.GetCount(Cells(id).GetMoveRow(pie), Cells(id).GetMoveColumn(pie))
-							If Cells(b).Name = vbNullString Then
-								HasAdjacentMine = True
+						If Pieces(id).GetMoveFlag(pie) > 1 Then
+							b = Board.GetCount(Pieces(id).GetMoveRow(pie), Pieces(id).GetMoveColumn(pie))
+							If Pieces(b).Name = vbNullString Then
+								IsInCheck = True
 							End If
 						End If
 					Next pie
@@ -356,7 +356,7 @@ Partial Module BoardEngine
 			Exit Function
 		End If
 
-		If TurnSign <> Cells(move.Piece).Counter Then
+		If TurnSign <> Pieces(move.Piece).Counter Then
 			IsMoveValid = False
 			Exit Function
 		End If
@@ -367,21 +367,21 @@ Partial Module BoardEngine
 		End If
 
 		If move.Captured > 0 Then
-			If Cells(move.Piece).Counter = Cells(move.Captured).Counter Then
+			If Pieces(move.Piece).Counter = Pieces(move.Captured).Counter Then
 				IsMoveValid = False
 				Exit Function
 			End If
 		End If
 	End Function
 
-	Public Function IsSpecialEdge(ByVal Piece As Byte, ByVal Y As Byte) As Boolean
+	Public Function IsPromotion(ByVal Piece As Byte, ByVal Y As Byte) As Boolean
 		' Pieces other than pawns get the default False. Pawns start in columns 2 and 7, so
 		' columns 1 and 8 are the far ends.
-		If Cells(Piece).Name = Labels.PrimaryText Then
+		If Pieces(Piece).Name = Labels.PrimaryText Then
 			If Y = 1 Or Y = 8 Then
-				IsSpecialEdge = True
+				IsPromotion = True
 			Else
-				IsSpecialEdge = False
+				IsPromotion = False
 			End If
 		End If
 	End Function
@@ -390,45 +390,45 @@ Partial Module BoardEngine
 	''' Side comes from the index alone: above 16 is -1, otherwise 1. Pieces not found on the board
 	''' stay inactive.
 	''' </summary>
-	Public Sub InitializeCells()
+	Public Sub InitializePieces()
 		Dim x As Byte
 		Dim y As Byte
 		Dim i As Integer
 
 		For i = 1 To 32
-			Cells(i).Row = 0
-			Cells(i).Column = 0
-			Cells(i).IsActive = False
-			Cells(i).Counter = 0
-			Cells(i).TargetRow = 0
-			Cells(i).TargetColumn = 0
+			Pieces(i).Row = 0
+			Pieces(i).Column = 0
+			Pieces(i).IsActive = False
+			Pieces(i).Counter = 0
+			Pieces(i).TargetRow = 0
+			Pieces(i).TargetColumn = 0
 		Next i
 
 		For x = 1 To 8
 			For y = 1 To 8
 				i = Board.GetCount(x, y)
 				If i > 0 Then
-					Cells(i).Row = x
-					Cells(i).Column = y
-					Cells(i).IsActive = True
+					Pieces(i).Row = x
+					Pieces(i).Column = y
+					Pieces(i).IsActive = True
 					If i > 16 Then
-						Cells(i).Counter = -1
+						Pieces(i).Counter = -1
 					Else
-						Cells(i).Counter = 1
+						Pieces(i).Counter = 1
 					End If
 				End If
 			Next y
 		Next x
 	End Sub
 
-	Public Sub ConvertToCenterCell(ByVal Piece As Byte)
+	Public Sub PromoteToQueen(ByVal Piece As Byte)
 		Dim NewCell As New Queen
 
-		NewCell.Counter = Cells(Piece).Counter
+		NewCell.Counter = Pieces(Piece).Counter
 		NewCell.Phase = Piece
-		NewCell.TryMoveTo(Cells(Piece).Row, Cells(Piece).Column)
+		NewCell.TryMoveTo(Pieces(Piece).Row, Pieces(Piece).Column)
 
-		Cells(Piece) = NewCell
+		Pieces(Piece) = NewCell
 	End Sub
 
 	Public Function ScoreMove(ByVal Color As Short) As Long
@@ -447,15 +447,15 @@ Partial Module BoardEngine
 
 		Try
 			For i = 1 To 32
-				If Cells(i).IsActive Then
-					TallyLine(Cells(i), Color, Line1, Line2)
-					TallyCell(Cells(i), Color, Moves1, Moves2)
-					TallyFlagged(Cells(i), Color, Flag1, Flag2)
-					TallyRegion(Cells(i), Color, Region1, Region2)
+				If Pieces(i).IsActive Then
+					TallyMaterial(Pieces(i), Color, Line1, Line2)
+					TallyMobility(Pieces(i), Color, Moves1, Moves2)
+					TallyAttacks(Pieces(i), Color, Flag1, Flag2)
+					TallyGuarded(Pieces(i), Color, Region1, Region2)
 				End If
 			Next i
 
-			TallyColumn(Color, Column1, Column2)
+			TallyUnguarded(Color, Column1, Column2)
 
 			If History.GetEnabled() Then
 				Text = "" & Column1 & "" & Column2 & "Black "
@@ -482,64 +482,64 @@ Partial Module BoardEngine
 	''' Index layout: 1 to 8 in column 1 and pawns 9 to 16 in column 2 for side 1. Pawns 17 to 24 in
 	''' column 7 and 25 to 32 in column 8 for side -1. Pictures(i) is the tile of piece i.
 	''' </summary>
-	Public Sub CreateCells()
+	Public Sub CreatePieces()
 		Dim Y As Short
 		For Y = 1 To 32
 			Select Case Y
 				Case 1
-					Cells(Y) = New Rook
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(1, 1)
+					Pieces(Y) = New Rook
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(1, 1)
 					Pictures(1) = My.Forms.MainForm.TileC1R8
 				Case 2
-					Cells(Y) = New Knight
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(2, 1)
+					Pieces(Y) = New Knight
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(2, 1)
 					Pictures(2) = My.Forms.MainForm.TileC2R8
 				Case 3
-					Cells(Y) = New Bishop
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(3, 1)
+					Pieces(Y) = New Bishop
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(3, 1)
 					Pictures(3) = My.Forms.MainForm.TileC3R8
 				Case 4
-					Cells(Y) = New Queen
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(4, 1)
+					Pieces(Y) = New Queen
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(4, 1)
 					Pictures(4) = My.Forms.MainForm.TileC4R8
 				Case 5
-					Cells(Y) = New KingPiece
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(5, 1)
+					Pieces(Y) = New KingPiece
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(5, 1)
 					Pictures(5) = My.Forms.MainForm.TileC5R8
 				Case 6
-					Cells(Y) = New Bishop
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(6, 1)
+					Pieces(Y) = New Bishop
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(6, 1)
 					Pictures(6) = My.Forms.MainForm.TileC6R8
 				Case 7
-					Cells(Y) = New Knight
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(7, 1)
+					Pieces(Y) = New Knight
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(7, 1)
 					Pictures(7) = My.Forms.MainForm.TileC7R8
 				Case 8
-					Cells(Y) = New Rook
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(8, 1)
+					Pieces(Y) = New Rook
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(8, 1)
 					Pictures(8) = My.Forms.MainForm.TileC8R8
 				Case 9 To 16
-					Cells(Y) = New Pawn
-					Cells(Y).Counter = 1
-					Cells(Y).Phase = Y
+					Pieces(Y) = New Pawn
+					Pieces(Y).Counter = 1
+					Pieces(Y).Phase = Y
 					' (Y - 1) Mod 8 + 1 maps pawns 9 to 16 and 17 to 24 onto rows 1 to 8.
-					Cells(Y).TryMoveTo((Y - 1) Mod 8 + 1, 2)
+					Pieces(Y).TryMoveTo((Y - 1) Mod 8 + 1, 2)
 
 					Pictures(9) = My.Forms.MainForm.TileC1R7
 					Pictures(10) = My.Forms.MainForm.TileC2R7
@@ -550,10 +550,10 @@ Partial Module BoardEngine
 					Pictures(15) = My.Forms.MainForm.TileC7R7
 					Pictures(16) = My.Forms.MainForm.TileC8R7
 				Case 17 To 24
-					Cells(Y) = New Pawn
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo((Y - 1) Mod 8 + 1, 7)
+					Pieces(Y) = New Pawn
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo((Y - 1) Mod 8 + 1, 7)
 
 					Pictures(17) = My.Forms.MainForm.TileC1R2
 					Pictures(18) = My.Forms.MainForm.TileC2R2
@@ -564,52 +564,52 @@ Partial Module BoardEngine
 					Pictures(23) = My.Forms.MainForm.TileC7R2
 					Pictures(24) = My.Forms.MainForm.TileC8R2
 				Case 25
-					Cells(Y) = New Rook
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(1, 8)
+					Pieces(Y) = New Rook
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(1, 8)
 					Pictures(25) = My.Forms.MainForm.TileC1R1
 				Case 26
-					Cells(Y) = New Knight
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(2, 8)
+					Pieces(Y) = New Knight
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(2, 8)
 					Pictures(26) = My.Forms.MainForm.TileC2R1
 				Case 27
-					Cells(Y) = New Bishop
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(3, 8)
+					Pieces(Y) = New Bishop
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(3, 8)
 					Pictures(27) = My.Forms.MainForm.TileC3R1
 				Case 28
-					Cells(Y) = New Queen
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(4, 8)
+					Pieces(Y) = New Queen
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(4, 8)
 					Pictures(28) = My.Forms.MainForm.TileC4R1
 				Case 29
-					Cells(Y) = New KingPiece
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(5, 8)
+					Pieces(Y) = New KingPiece
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(5, 8)
 					Pictures(29) = My.Forms.MainForm.TileC5R1
 				Case 30
-					Cells(Y) = New Bishop
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(6, 8)
+					Pieces(Y) = New Bishop
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(6, 8)
 					Pictures(30) = My.Forms.MainForm.TileC6R1
 				Case 31
-					Cells(Y) = New Knight
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(7, 8)
+					Pieces(Y) = New Knight
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(7, 8)
 					Pictures(31) = My.Forms.MainForm.TileC7R1
 				Case 32
-					Cells(Y) = New Rook
-					Cells(Y).Counter = -1
-					Cells(Y).Phase = Y
-					Cells(Y).TryMoveTo(8, 8)
+					Pieces(Y) = New Rook
+					Pieces(Y).Counter = -1
+					Pieces(Y).Phase = Y
+					Pieces(Y).TryMoveTo(8, 8)
 					Pictures(32) = My.Forms.MainForm.TileC8R1
 			End Select
 
@@ -622,7 +622,7 @@ Partial Module BoardEngine
 	''' Returns True only when a piece stood on the square. On an error it reports and returns
 	''' False.
 	''' </summary>
-	Public Function TryHideCell(ByRef x As Byte, ByRef y As Byte) As Boolean
+	Public Function CapturePiece(ByRef x As Byte, ByRef y As Byte) As Boolean
 		Dim Fig As Byte
 
 		On Error GoTo L1
@@ -630,7 +630,7 @@ Partial Module BoardEngine
 		Fig = Board.GetCount(x, y)
 
 		If Fig > 0 Then
-			Cells(Fig).ResetPosition()
+			Pieces(Fig).ResetPosition()
 			Pictures(Fig).Visible = False
 			Beep()
 			Return True
@@ -643,9 +643,9 @@ L1:
 	End Function
 
 	''' <summary>
-	''' Same capture as TryHideCell but leaves the pictures alone, for use while searching.
+	''' Same capture as CapturePiece but leaves the pictures alone, for use while searching.
 	''' </summary>
-	Public Sub TryRevealCell(ByRef x As Byte, ByRef y As Byte)
+	Public Sub CapturePieceInSearch(ByRef x As Byte, ByRef y As Byte)
 		Dim Fig As Byte
 
 		On Error GoTo L1
@@ -653,7 +653,7 @@ L1:
 		Fig = Board.GetCount(x, y)
 
 		If Fig > 0 Then
-			Cells(Fig).ResetPosition()
+			Pieces(Fig).ResetPosition()
 		End If
 L0:
 		Exit Sub
@@ -662,13 +662,13 @@ L1:
 		Resume L0
 	End Sub
 
-	Public Sub ConvertToRegionCell(ByVal Piece As Byte)
+	Public Sub DemoteToPawn(ByVal Piece As Byte)
 		Dim NewCell As New Pawn
 
-		NewCell.Counter = Cells(Piece).Counter
+		NewCell.Counter = Pieces(Piece).Counter
 		NewCell.Phase = Piece
-		NewCell.TryMoveTo(Cells(Piece).Row, Cells(Piece).Column)
+		NewCell.TryMoveTo(Pieces(Piece).Row, Pieces(Piece).Column)
 
-		Cells(Piece) = NewCell
+		Pieces(Piece) = NewCell
 	End Sub
 End Module

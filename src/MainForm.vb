@@ -66,7 +66,7 @@ Partial Class MainForm
             ' A result outside 1..32 means the engine found no move. Clearing History's flag ends
             ' this loop and blocks further engine turns until a new game.
             If GameNum < 1 Or GameNum > 32 Then
-                If BoardEngine.HasAdjacentMine(BoardEngine.TurnSign) Then
+                If BoardEngine.IsInCheck(BoardEngine.TurnSign) Then
                     MsgBox(StringDecoder.GetString(1046114152))
                 Else
                     MsgBox(StringDecoder.GetString(1046114179))
@@ -74,17 +74,17 @@ Partial Class MainForm
                 BoardEngine.History.SetDirty(False)           ' Disallow Undoing
                 CheckTimer.Enabled = False                  ' Stop Timer
             Else
-                Call BoardEngine.PlayCell(GameNum, i)
+                Call BoardEngine.PlayMove(GameNum, i)
                 BoardEngine.TurnSign = -BoardEngine.TurnSign
             End If
             ' Shows a message when both flags are off.
-            If Not BoardEngine.PendingFlags(0) And Not BoardEngine.PendingFlags(2) Then
+            If Not BoardEngine.HumanPlays(0) And Not BoardEngine.HumanPlays(2) Then
                 MsgBox(StringDecoder.GetString(1046114205))
             End If
             ' TurnSign is 1 or -1, so the flag index is 2 or 0. For example, TurnSign = -1 reads
-            ' PendingFlags(0). The engine keeps playing only while undoing is still allowed and
+            ' HumanPlays(0). The engine keeps playing only while undoing is still allowed and
             ' the side now to move has its flag off.
-            GameAvailable = BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign)
+            GameAvailable = BoardEngine.History.GetDirty() And Not BoardEngine.HumanPlays(1 + BoardEngine.TurnSign)
         Loop While GameAvailable
     End Sub
 
@@ -98,12 +98,12 @@ Partial Class MainForm
                 ' Squares whose column plus row is even are drawn light.
                 If ((i + j) And 1) = 0 Then
                     brush.Color = Color.LightSlateGray
-                    ' Total is 9 * MineCount, so row j = 1 is drawn at y = 8 * MineCount and row 8
-                    ' at y = MineCount. Columns start one cell in from the left edge.
-                    g.FillRectangle(brush, i * BoardEngine.CellCount, BoardEngine.Total - BoardEngine.MineCount * j, BoardEngine.CellCount, BoardEngine.MineCount)
+                    ' BoardHeight is 9 * CellHeight, so row j = 1 is drawn at y = 8 * CellHeight and row 8
+                    ' at y = CellHeight. Columns start one cell in from the left edge.
+                    g.FillRectangle(brush, i * BoardEngine.CellWidth, BoardEngine.BoardHeight - BoardEngine.CellHeight * j, BoardEngine.CellWidth, BoardEngine.CellHeight)
                 Else
                     brush.Color = Color.DarkGray
-                    g.FillRectangle(brush, i * BoardEngine.CellCount, BoardEngine.Total - BoardEngine.MineCount * j, BoardEngine.CellCount, BoardEngine.MineCount)   ' Dark Grey
+                    g.FillRectangle(brush, i * BoardEngine.CellWidth, BoardEngine.BoardHeight - BoardEngine.CellHeight * j, BoardEngine.CellWidth, BoardEngine.CellHeight)   ' Dark Grey
                 End If
             Next j
         Next i
@@ -114,12 +114,12 @@ Partial Class MainForm
 
     Private Sub NewForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BoardEngine.History.SetDirty(True)        ' allow Undoing
-        BoardEngine.PendingFlags(0) = False
-        ' With TurnSign = 1, PendingFlags(2) is the flag checked, and it starts True, so the
+        BoardEngine.HumanPlays(0) = False
+        ' With TurnSign = 1, HumanPlays(2) is the flag checked, and it starts True, so the
         ' engine does not open the game.
-        BoardEngine.PendingFlags(2) = True
-        ToggleFirstItem.Checked = BoardEngine.PendingFlags(0)
-        ToggleThirdItem.Checked = BoardEngine.PendingFlags(2)
+        BoardEngine.HumanPlays(2) = True
+        ToggleFirstItem.Checked = BoardEngine.HumanPlays(0)
+        ToggleThirdItem.Checked = BoardEngine.HumanPlays(2)
         BoardEngine.TurnSign = 1
         StatusBar.Items(StringDecoder.GetString(1046112740)).Text = String.Empty
         StatusBar.Items(StringDecoder.GetString(1046112766)).Text = String.Empty
@@ -128,16 +128,16 @@ Partial Class MainForm
         BoardEngine.Board = New Board      ' Empty the Board
         ' Cells start square. The derived sizes below must be kept in step with the copies in
         ' Board_ResizeEnd.
-        BoardEngine.MineCount = BoardEngine.CellCount ' Forcing Square Cells
-        BoardEngine.LastRow = BoardEngine.CellCount * 15
-        BoardEngine.LastColumn = BoardEngine.MineCount * 15
-        BoardEngine.Score = 9 * BoardEngine.LastColumn
-        BoardEngine.Total = 9 * BoardEngine.MineCount
+        BoardEngine.CellHeight = BoardEngine.CellWidth ' Forcing Square Cells
+        BoardEngine.CellWidthTwips = BoardEngine.CellWidth * 15
+        BoardEngine.CellHeightTwips = BoardEngine.CellHeight * 15
+        BoardEngine.BoardHeightTwips = 9 * BoardEngine.CellHeightTwips
+        BoardEngine.BoardHeight = 9 * BoardEngine.CellHeight
         ' Room for 10 cells across and 13 down: the 8 board squares plus margins, menu and status
         ' bar.
-        Me.Width = 10 * BoardEngine.CellCount
-        Me.Height = 13 * BoardEngine.MineCount
-        Call BoardEngine.CreateCells()
+        Me.Width = 10 * BoardEngine.CellWidth
+        Me.Height = 13 * BoardEngine.CellHeight
+        Call BoardEngine.CreatePieces()
     End Sub 'NewForm
 
     Private Sub Exit_Board(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
@@ -149,8 +149,8 @@ Partial Class MainForm
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = Array.IndexOf(BoardEngine.Pictures, sCell)
-        move.FromRow = BoardEngine.Cells(move.Piece).Row
-        move.FromColumn = BoardEngine.Cells(move.Piece).Column
+        move.FromRow = BoardEngine.Pieces(move.Piece).Row
+        move.FromColumn = BoardEngine.Pieces(move.Piece).Column
         ' offsetX and offsetY are the mouse position inside the dragged tile. Adding them to the
         ' tile's position gives the drop point in form coordinates.
         ' A drop off the board fails here; the square stays as far as it got, off the board or
@@ -167,22 +167,22 @@ Partial Class MainForm
         End Try
         If BoardEngine.IsMoveValid(move) Then
             ' The target piece is hidden before the mover lands on its cell.
-            BoardEngine.TryHideCell(move.CapturedRow, move.CapturedColumn)
-            BoardEngine.Cells(move.Piece).TryMoveTo(move.ToRow, move.ToColumn)
-            If BoardEngine.IsSpecialEdge(move.Piece, move.ToColumn) Then
-                BoardEngine.ConvertToCenterCell(move.Piece)
+            BoardEngine.CapturePiece(move.CapturedRow, move.CapturedColumn)
+            BoardEngine.Pieces(move.Piece).TryMoveTo(move.ToRow, move.ToColumn)
+            If BoardEngine.IsPromotion(move.Piece, move.ToColumn) Then
+                BoardEngine.PromoteToQueen(move.Piece)
                 move.Promotion = "q"c
             End If
-            ' If the move leaves HasAdjacentMine true for the mover, every step is reversed:
+            ' If the move leaves IsInCheck true for the mover, every step is reversed:
             ' promotion first, then the mover, then any captured piece.
-            If BoardEngine.HasAdjacentMine(BoardEngine.TurnSign) Then
+            If BoardEngine.IsInCheck(BoardEngine.TurnSign) Then
                 MsgBox(StringDecoder.GetString(1046114227))
                 If move.Promotion = StringDecoder.GetString(1046110209) Then
-                    BoardEngine.ConvertToRegionCell(move.Piece)
+                    BoardEngine.DemoteToPawn(move.Piece)
                 End If
-                BoardEngine.Cells(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
+                BoardEngine.Pieces(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
                 If move.Captured > 0 Then
-                    BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
+                    BoardEngine.Pieces(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
                     RefreshTile(move.Captured)
                 End If
             Else
@@ -193,9 +193,9 @@ Partial Class MainForm
         End If
         ' Chr(96 + x) turns a column number into a letter. For example, 1 gives "a" and 8 gives
         ' "h".
-        StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110217) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.FromRow) & move.FromColumn
-        StatusBar.Items(StringDecoder.GetString(1046112766)).Text = StringDecoder.GetString(1046110230) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn
-        BoardEngine.ShowStatus(BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Cells(move.Piece).Counter)
+        StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110217) & BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.FromRow) & move.FromColumn
+        StatusBar.Items(StringDecoder.GetString(1046112766)).Text = StringDecoder.GetString(1046110230) & BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn
+        BoardEngine.ShowStatus(BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Pieces(move.Piece).Counter)
         ' This runs whether or not the move was accepted, so the picture is placed from the
         ' engine's cell position rather than the drop point.
         RefreshTile(move.Piece)
@@ -268,14 +268,14 @@ Partial Class MainForm
 
     'Return Screen Coordinate to 1 .. 8 horizontal cell number
     Public Function ColumnFromX(ByVal CurrentX As Single) As Byte
-        ' Example: x = 100 with CellCount 32 gives column 3.
-        ColumnFromX = Int(CurrentX / BoardEngine.CellCount)
+        ' Example: x = 100 with CellWidth 32 gives column 3.
+        ColumnFromX = Int(CurrentX / BoardEngine.CellWidth)
     End Function
 
     ' Return Screen Coordinate to 1 .. 8 vertical cell number
     Public Function RowFromY(ByVal CurrentY As Single) As Byte
-        ' Rows count up from the bottom. Example: y = 260 with MineCount 32 gives 9 - 8 = 1.
-        RowFromY = 9 - Int(CurrentY / BoardEngine.MineCount)
+        ' Rows count up from the bottom. Example: y = 260 with CellHeight 32 gives 9 - 8 = 1.
+        RowFromY = 9 - Int(CurrentY / BoardEngine.CellHeight)
     End Function
 
 #End Region
@@ -291,21 +291,21 @@ Partial Class MainForm
         Dim exists As Boolean = True
         ' A lookup that throws leaves exists True.
         Try
-            If BoardEngine.Cells(index) Is Nothing Then
+            If BoardEngine.Pieces(index) Is Nothing Then
                 exists = False
             End If
         Catch
         End Try
         If exists Then
-            If BoardEngine.Cells(index).IsActive Then
+            If BoardEngine.Pieces(index).IsActive Then
                 BoardEngine.Pictures(index).Visible = True
-                BoardEngine.Pictures(index).Width = BoardEngine.CellCount
-                BoardEngine.Pictures(index).Height = BoardEngine.MineCount
-                ' LastRow is CellCount * 15 and ScaleX divides by 15, so Left is Row * CellCount.
-                ' Example: Row 3 with CellCount 32 gives 1440 / 15 = 96.
-                BoardEngine.Pictures(index).Left = ScaleX(BoardEngine.Cells(index).Row * BoardEngine.LastRow)
-                ' Example: Column 1 with MineCount 32 gives Top = 8 * 32 = 256.
-                BoardEngine.Pictures(index).Top = ScaleY((9 - BoardEngine.Cells(index).Column) * BoardEngine.LastColumn)
+                BoardEngine.Pictures(index).Width = BoardEngine.CellWidth
+                BoardEngine.Pictures(index).Height = BoardEngine.CellHeight
+                ' CellWidthTwips is CellWidth * 15 and ScaleX divides by 15, so Left is Row * CellWidth.
+                ' Example: Row 3 with CellWidth 32 gives 1440 / 15 = 96.
+                BoardEngine.Pictures(index).Left = ScaleX(BoardEngine.Pieces(index).Row * BoardEngine.CellWidthTwips)
+                ' Example: Column 1 with CellHeight 32 gives Top = 8 * 32 = 256.
+                BoardEngine.Pictures(index).Top = ScaleY((9 - BoardEngine.Pieces(index).Column) * BoardEngine.CellHeightTwips)
             Else
                 BoardEngine.Pictures(index).Visible = False
             End If
@@ -313,14 +313,14 @@ Partial Class MainForm
     End Sub
 
     Private Sub Board_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ResizeEnd
-        ' CInt rounds, and nothing here forces square cells. Example: Width 330 gives CellCount
-        ' 33, while Height 420 gives MineCount 32.
-        BoardEngine.CellCount = CInt(Me.Width / 10)
-        BoardEngine.MineCount = CInt(Me.Height / 13)
-        BoardEngine.LastRow = BoardEngine.CellCount * 15
-        BoardEngine.LastColumn = BoardEngine.MineCount * 15
-        BoardEngine.Score = 9 * BoardEngine.LastColumn
-        BoardEngine.Total = 9 * BoardEngine.MineCount
+        ' CInt rounds, and nothing here forces square cells. Example: Width 330 gives CellWidth
+        ' 33, while Height 420 gives CellHeight 32.
+        BoardEngine.CellWidth = CInt(Me.Width / 10)
+        BoardEngine.CellHeight = CInt(Me.Height / 13)
+        BoardEngine.CellWidthTwips = BoardEngine.CellWidth * 15
+        BoardEngine.CellHeightTwips = BoardEngine.CellHeight * 15
+        BoardEngine.BoardHeightTwips = 9 * BoardEngine.CellHeightTwips
+        BoardEngine.BoardHeight = 9 * BoardEngine.CellHeight
         Me.Invalidate()
         Dim i As Byte
         ' All 32 pieces are repositioned with the new sizes.
@@ -333,7 +333,7 @@ Partial Class MainForm
     Private Sub CheckTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckTimer.Tick
         ' Turning the timer off first makes each enable give a single tick.
         CheckTimer.Enabled = False
-        If BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
+        If BoardEngine.History.GetDirty() And Not BoardEngine.HumanPlays(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub
@@ -342,26 +342,26 @@ Partial Class MainForm
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = Array.IndexOf(BoardEngine.Pictures, TileMenu.SourceControl)
-        move.FromColumn = BoardEngine.Cells(move.Piece).Column
-        move.FromRow = BoardEngine.Cells(move.Piece).Row
+        move.FromColumn = BoardEngine.Pieces(move.Piece).Column
+        move.FromRow = BoardEngine.Pieces(move.Piece).Row
         ' The checks apply only when the piece is on row 1 or 8, with the piece named by the
         ' second string on column 5 of the same row.
-        If BoardEngine.Cells(move.Piece).Name = StringDecoder.GetString(1046112651) And (move.FromColumn = 1 Or move.FromColumn = 8) Then
+        If BoardEngine.Pieces(move.Piece).Name = StringDecoder.GetString(1046112651) And (move.FromColumn = 1 Or move.FromColumn = 8) Then
             move.Captured = BoardEngine.Board.GetCount(5, move.FromColumn)
             If move.Captured > 0 Then
-                If BoardEngine.Cells(move.Captured).Name = StringDecoder.GetString(1046112485) Then
+                If BoardEngine.Pieces(move.Captured).Name = StringDecoder.GetString(1046112485) Then
                     If move.FromRow = 1 Then
                         ' From column 1, columns 2 to 4 must be empty. From column 8, columns 7
                         ' and 6 must be empty.
                         If BoardEngine.Board.GetCount(2, move.FromColumn) = 0 And BoardEngine.Board.GetCount(3, move.FromColumn) = 0 And BoardEngine.Board.GetCount(4, move.FromColumn) = 0 Then
-                            BoardEngine.ResolveTurn(move)
-                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110262), BoardEngine.Cells(move.Piece).Counter)
+                            BoardEngine.Castle(move)
+                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110262), BoardEngine.Pieces(move.Piece).Counter)
                             StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110262)
                         End If
                     ElseIf move.FromRow = 8 Then
                         If BoardEngine.Board.GetCount(7, move.FromColumn) = 0 And BoardEngine.Board.GetCount(6, move.FromColumn) = 0 Then
-                            BoardEngine.ResolveTurn(move)
-                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110274), BoardEngine.Cells(move.Piece).Counter)
+                            BoardEngine.Castle(move)
+                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110274), BoardEngine.Pieces(move.Piece).Counter)
                             StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110274)
                         End If
                     End If
@@ -379,7 +379,7 @@ Partial Class MainForm
         BoardEngine.History.SetDirty(True)
         BoardEngine.Board.ClearCounts()
         BoardEngine.TurnSign = 1
-        BoardEngine.CreateCells()
+        BoardEngine.CreatePieces()
         StatusBar.Items(StringDecoder.GetString(1046112740)).Text = String.Empty
         StatusBar.Items(StringDecoder.GetString(1046112766)).Text = String.Empty
         Dim moveVoice As String = StringDecoder.GetString(1046114217)
@@ -396,13 +396,13 @@ Partial Class MainForm
         Try
             Dim move As BoardPosition = BoardEngine.History.Peek()
             If move.Promotion = StringDecoder.GetString(1046110209) Then
-                BoardEngine.ConvertToRegionCell(move.Piece)
+                BoardEngine.DemoteToPawn(move.Piece)
             End If
-            BoardEngine.Cells(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
+            BoardEngine.Pieces(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
             RefreshTile(move.Piece)
-            BoardEngine.ShowStatus(StringDecoder.GetString(1046110284) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Cells(move.Piece).Counter)
+            BoardEngine.ShowStatus(StringDecoder.GetString(1046110284) & BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Pieces(move.Piece).Counter)
             If move.Captured > 0 Then
-                BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
+                BoardEngine.Pieces(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
                 RefreshTile(move.Captured)
             End If
             ' Each click removes one recorded move and hands the turn back.
@@ -426,18 +426,18 @@ Partial Class MainForm
     End Sub
 
     Private Sub ToggleFirstItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleFirstItem.Click
-        BoardEngine.PendingFlags(0) = Not BoardEngine.PendingFlags(0)
-        ToggleFirstItem.Checked = BoardEngine.PendingFlags(0)
+        BoardEngine.HumanPlays(0) = Not BoardEngine.HumanPlays(0)
+        ToggleFirstItem.Checked = BoardEngine.HumanPlays(0)
         ' After a toggle, the engine starts at once if the side to move is no longer flagged.
-        If BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
+        If BoardEngine.History.GetDirty() And Not BoardEngine.HumanPlays(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub
 
     Private Sub ToggleThirdItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleThirdItem.Click
-        BoardEngine.PendingFlags(2) = Not BoardEngine.PendingFlags(2)
-        ToggleThirdItem.Checked = BoardEngine.PendingFlags(2)
-        If BoardEngine.History.GetDirty() And Not BoardEngine.PendingFlags(1 + BoardEngine.TurnSign) Then
+        BoardEngine.HumanPlays(2) = Not BoardEngine.HumanPlays(2)
+        ToggleThirdItem.Checked = BoardEngine.HumanPlays(2)
+        If BoardEngine.History.GetDirty() And Not BoardEngine.HumanPlays(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub

@@ -16,8 +16,8 @@ Friend Module Game
         main.CheckTimer.Enabled = False
         main.NewGameItem.PerformClick()
         ' As the form's Load sets them: Black is played by the engine, White by a person.
-        BoardEngine.PendingFlags(0) = False
-        BoardEngine.PendingFlags(2) = True
+        BoardEngine.HumanPlays(0) = False
+        BoardEngine.HumanPlays(2) = True
         Return main
     End Function
 
@@ -27,10 +27,10 @@ Friend Module Game
     Function Position(ByVal ParamArray placements() As Integer) As MainForm
         Dim main As MainForm = NewGame()
         For i As Short = 1 To 32
-            BoardEngine.Cells(i).ResetPosition()
+            BoardEngine.Pieces(i).ResetPosition()
         Next
         For k As Integer = 0 To placements.Length - 1 Step 3
-            BoardEngine.Cells(placements(k)).TryMoveTo(CByte(placements(k + 1)), CByte(placements(k + 2)))
+            BoardEngine.Pieces(placements(k)).TryMoveTo(CByte(placements(k + 1)), CByte(placements(k + 2)))
         Next
         For i As Short = 1 To 32
             main.RefreshTile(i)
@@ -45,7 +45,7 @@ Friend Module Game
     Sub Drag(ByVal i As Integer, ByVal file As Integer, ByVal rank As Integer)
         Dim tile As Control = BoardEngine.Pictures(i)
         Mouse(tile, "OnMouseDown", 5, 5)
-        Mouse(tile, "OnMouseMove", 5 + file * BoardEngine.CellCount - tile.Left, 5 + (9 - rank) * BoardEngine.MineCount - tile.Top)
+        Mouse(tile, "OnMouseMove", 5 + file * BoardEngine.CellWidth - tile.Left, 5 + (9 - rank) * BoardEngine.CellHeight - tile.Top)
         Mouse(tile, "OnMouseUp", 5, 5)
     End Sub
 
@@ -85,12 +85,12 @@ Friend Module Game
 
     ''' <summary>Piece i stands on the square (file, rank) and its tile is drawn there.</summary>
     Sub AssertTileOn(ByVal i As Integer, ByVal file As Integer, ByVal rank As Integer)
-        Assert.True(BoardEngine.Cells(i).IsActive)
-        Assert.Equal(file, CInt(BoardEngine.Cells(i).Row))
-        Assert.Equal(rank, CInt(BoardEngine.Cells(i).Column))
+        Assert.True(BoardEngine.Pieces(i).IsActive)
+        Assert.Equal(file, CInt(BoardEngine.Pieces(i).Row))
+        Assert.Equal(rank, CInt(BoardEngine.Pieces(i).Column))
         Assert.True(BoardEngine.Pictures(i).Visible)
-        Assert.Equal(file * BoardEngine.CellCount, BoardEngine.Pictures(i).Left)
-        Assert.Equal((9 - rank) * BoardEngine.MineCount, BoardEngine.Pictures(i).Top)
+        Assert.Equal(file * BoardEngine.CellWidth, BoardEngine.Pictures(i).Left)
+        Assert.Equal((9 - rank) * BoardEngine.CellHeight, BoardEngine.Pictures(i).Top)
     End Sub
 
 End Module

@@ -4,9 +4,9 @@ Public Class Job03EngineTests
     Private Shared Function Moves(ByVal side As Integer) As List(Of String)
         Dim found As New List(Of String)
         For i As Byte = 1 To 32
-            If BoardEngine.Cells(i).IsActive And BoardEngine.Cells(i).Counter = side Then
-                For j As Byte = 1 To BoardEngine.Cells(i).GenerateMoves()
-                    found.Add(i & ":" & BoardEngine.Cells(i).GetMoveRow(j) & ":" & BoardEngine.Cells(i).GetMoveColumn(j))
+            If BoardEngine.Pieces(i).IsActive And BoardEngine.Pieces(i).Counter = side Then
+                For j As Byte = 1 To BoardEngine.Pieces(i).GenerateMoves()
+                    found.Add(i & ":" & BoardEngine.Pieces(i).GetMoveRow(j) & ":" & BoardEngine.Pieces(i).GetMoveColumn(j))
                 Next
             End If
         Next
@@ -38,7 +38,7 @@ Public Class Job03EngineTests
         Assert.Equal(1, BoardEngine.TurnSign)
         Assert.Equal(before + 1, BoardEngine.History.GetCount())
         Assert.Contains(LastMove(), legal)
-        Assert.False(BoardEngine.HasAdjacentMine(-1))
+        Assert.False(BoardEngine.IsInCheck(-1))
     End Sub
 
     <Fact>
@@ -46,13 +46,13 @@ Public Class Job03EngineTests
         ' Black king e8 checked by the White rook e1; White king a1; Black rook h7.
         Dim form As MainForm = Game.Position(29, 5, 8, 8, 5, 1, 5, 1, 1, 32, 8, 7)
         BoardEngine.TurnSign = -1
-        Assert.True(BoardEngine.HasAdjacentMine(-1))
+        Assert.True(BoardEngine.IsInCheck(-1))
         Dim legal As List(Of String) = Moves(-1)
 
         Assert.False(Game.ClosingMessageBox(Sub() form.ProcessTurn()))
 
         Assert.Contains(LastMove(), legal)
-        Assert.False(BoardEngine.HasAdjacentMine(-1))
+        Assert.False(BoardEngine.IsInCheck(-1))
         Assert.Equal(1, BoardEngine.TurnSign)
     End Sub
 
@@ -65,7 +65,7 @@ Public Class Job03EngineTests
         BoardEngine.TurnSign = -1
         BoardEngine.FindBestMove(piece, move)
         Assert.Equal(0, CInt(piece))
-        Assert.True(BoardEngine.HasAdjacentMine(-1))
+        Assert.True(BoardEngine.IsInCheck(-1))
         ' ProcessTurn says so and stops the game.
         Assert.True(Game.ClosingMessageBox(Sub() form.ProcessTurn()))
         Assert.False(BoardEngine.History.GetDirty())
@@ -75,25 +75,25 @@ Public Class Job03EngineTests
         BoardEngine.TurnSign = -1
         BoardEngine.FindBestMove(piece, move)
         Assert.Equal(0, CInt(piece))
-        Assert.False(BoardEngine.HasAdjacentMine(-1))
+        Assert.False(BoardEngine.IsInCheck(-1))
     End Sub
 
     <Fact>
     Public Sub ARookChecksTheKingUnlessAPieceStandsBetween()
         ' White king e1, Black king e8, White rook e4.
         Game.Position(5, 5, 1, 29, 5, 8, 1, 5, 4)
-        Assert.True(BoardEngine.HasAdjacentMine(-1))
+        Assert.True(BoardEngine.IsInCheck(-1))
 
         ' A Black pawn on e6 blocks the line.
         Game.Position(5, 5, 1, 29, 5, 8, 1, 5, 4, 21, 5, 6)
-        Assert.False(BoardEngine.HasAdjacentMine(-1))
+        Assert.False(BoardEngine.IsInCheck(-1))
     End Sub
 
     <Fact>
     Public Sub SelectMoveRefusesAnIndexPastTheGeneratedMoves()
         ' White rook h1, White king e1, Black king e8.
         Game.Position(8, 8, 1, 5, 5, 1, 29, 5, 8)
-        Dim rook As ChessPiece = BoardEngine.Cells(8)
+        Dim rook As ChessPiece = BoardEngine.Pieces(8)
         Dim past As Byte = rook.GenerateMoves() + 1
         Dim selected As Boolean = True
 

@@ -3,8 +3,8 @@ Public Class Job05CastlingTests
     <Fact>
     Public Sub ResolveTurnPutsTheH1RookOnF1AndTheKingOnG1()
         Dim form As MainForm = Game.NewGame()
-        BoardEngine.Cells(6).ResetPosition()
-        BoardEngine.Cells(7).ResetPosition()
+        BoardEngine.Pieces(6).ResetPosition()
+        BoardEngine.Pieces(7).ResetPosition()
         Dim before As Integer = BoardEngine.History.GetCount()
         Dim move As New BoardPosition
         move.Reset()
@@ -13,7 +13,7 @@ Public Class Job05CastlingTests
         move.FromColumn = 1
         move.Captured = 5
 
-        BoardEngine.ResolveTurn(move)
+        BoardEngine.Castle(move)
 
         Assert.Equal(8, BoardEngine.Board.GetCount(6, 1))
         Assert.Equal(5, BoardEngine.Board.GetCount(7, 1))

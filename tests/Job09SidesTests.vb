@@ -6,12 +6,12 @@ Public Class Job09SidesTests
         Dim before As Integer = BoardEngine.History.GetCount()
 
         form.ToggleFirstItem.PerformClick()
-        Assert.True(BoardEngine.PendingFlags(0))
+        Assert.True(BoardEngine.HumanPlays(0))
         Assert.True(form.ToggleFirstItem.Checked)
         Assert.Equal(before, BoardEngine.History.GetCount())
 
         form.ToggleThirdItem.PerformClick()
-        Assert.False(BoardEngine.PendingFlags(2))
+        Assert.False(BoardEngine.HumanPlays(2))
         Assert.False(form.ToggleThirdItem.Checked)
         Assert.Equal(before + 1, BoardEngine.History.GetCount())
         Assert.InRange(CInt(BoardEngine.History.Peek().Piece), 1, 16)

@@ -7,10 +7,10 @@ Public Class Job12ResizeTests
 
         GetType(Form).GetMethod("OnResizeEnd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, New Object() {EventArgs.Empty})
 
-        Assert.Equal(CInt(form.Width / 10), BoardEngine.CellCount)
-        Assert.Equal(CInt(form.Height / 13), BoardEngine.MineCount)
-        Assert.Equal(BoardEngine.CellCount, BoardEngine.Pictures(1).Width)
-        Assert.Equal(BoardEngine.MineCount, BoardEngine.Pictures(1).Height)
+        Assert.Equal(CInt(form.Width / 10), BoardEngine.CellWidth)
+        Assert.Equal(CInt(form.Height / 13), BoardEngine.CellHeight)
+        Assert.Equal(BoardEngine.CellWidth, BoardEngine.Pictures(1).Width)
+        Assert.Equal(BoardEngine.CellHeight, BoardEngine.Pictures(1).Height)
         Game.AssertStartSquares()
     End Sub
 
