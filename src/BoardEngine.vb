@@ -21,16 +21,16 @@ Partial Module BoardEngine
 	''' Plays the MoveNumber-th entry of the piece's move list, so GenerateMoves runs first to make
 	''' GetMoveRow and GetMoveColumn refer to the current position.
 	''' </summary>
-	Public Sub PlayMove(ByVal Move As Byte, ByVal MoveNumber As Byte)
+	Public Sub PlayMove(ByVal Piece As Byte, ByVal MoveNumber As Byte)
 		Dim MovedFigure As New BoardPosition
 
 		'move initialization
-		Pieces(Move).GenerateMoves()
-		MovedFigure.Piece = Move
-		MovedFigure.FromRow = Pieces(Move).Row
-		MovedFigure.FromColumn = Pieces(Move).Column
-		MovedFigure.ToRow = Pieces(Move).GetMoveRow(MoveNumber)
-		MovedFigure.ToColumn = Pieces(Move).GetMoveColumn(MoveNumber)
+		Pieces(Piece).GenerateMoves()
+		MovedFigure.Piece = Piece
+		MovedFigure.FromRow = Pieces(Piece).Row
+		MovedFigure.FromColumn = Pieces(Piece).Column
+		MovedFigure.ToRow = Pieces(Piece).GetMoveRow(MoveNumber)
+		MovedFigure.ToColumn = Pieces(Piece).GetMoveColumn(MoveNumber)
 
 		' Captured holds the index in Pieces of the piece on the target square, or 0 when the
 		' square is empty.
@@ -105,12 +105,12 @@ Partial Module BoardEngine
 	''' Adds the piece's number of generated moves to Value1 for Color's pieces, otherwise to
 	''' Value2.
 	''' </summary>
-	Public Sub TallyMobility(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Short, ByRef Value2 As Short)
+	Public Sub TallyMobility(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Short, ByRef Value2 As Short)
 		Dim FigValue As Short
 
-		FigValue = move.GenerateMoves()
+		FigValue = piece.GenerateMoves()
 
-		If move.Counter = Color Then
+		If piece.Counter = Color Then
 			Value1 = Value1 + FigValue
 		Else
 			Value2 = Value2 + FigValue
@@ -122,16 +122,16 @@ Partial Module BoardEngine
 	''' Each capture target gets its TargetRow raised by one. TallyUnguarded later treats a piece with
 	''' TargetRow 0 as not attacked.
 	''' </summary>
-	Public Sub TallyGuarded(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyGuarded(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim Fig As Byte
 		Dim FigValue As Byte
 		Dim c As Byte
 		Dim Count As Byte
 
-		Count = move.GenerateCaptures()
+		Count = piece.GenerateCaptures()
 
 		For c = 1 To Count
-			Fig = Board.GetCount(move.GetCaptureRow(c), move.GetCaptureColumn(c))
+			Fig = Board.GetCount(piece.GetCaptureRow(c), piece.GetCaptureColumn(c))
 			FigValue = Pieces(Fig).Side
 			Pieces(Fig).TargetRow = Pieces(Fig).TargetRow + 1
 
@@ -145,7 +145,7 @@ Partial Module BoardEngine
 				FigValue = 0
 			End If
 
-			If move.Counter = Color Then
+			If piece.Counter = Color Then
 				Value1 = Value1 + FigValue
 			Else
 				Value2 = Value2 + FigValue
@@ -157,28 +157,28 @@ Partial Module BoardEngine
 	''' For Color's pieces a flag-2 move onto a piece adds that piece's Side, times four unless the
 	''' mover's Side is lower. With mover Side 3 and target Side 1 it adds 4.
 	''' </summary>
-	Public Sub TallyAttacks(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyAttacks(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim PiecePos As Byte
 		Dim FigValue As Byte
-		Dim attackingpieces As Byte
+		Dim attacked As Byte
 		Dim Count As Byte
 
 		Try
-			Count = move.GenerateMoves()
+			Count = piece.GenerateMoves()
 			For PiecePos = 1 To Count
-				If move.GetMoveFlag(PiecePos) = 2 Then
-					attackingpieces = Board.GetCount(move.GetMoveRow(PiecePos), move.GetMoveColumn(PiecePos))
-					FigValue = Pieces(attackingpieces).Side
+				If piece.GetMoveFlag(PiecePos) = 2 Then
+					attacked = Board.GetCount(piece.GetMoveRow(PiecePos), piece.GetMoveColumn(PiecePos))
+					FigValue = Pieces(attacked).Side
 
-					If move.Counter = Color Then
-						If move.Side < Pieces(attackingpieces).Side Then
+					If piece.Counter = Color Then
+						If piece.Side < Pieces(attacked).Side Then
 							Value1 = Value1 + FigValue
 						Else
 							Value1 = Value1 + FigValue * 4
 						End If
 					Else
 						' Counts flag-2 moves of the other side on the mover itself.
-						move.TargetColumn = move.TargetColumn + 1
+						piece.TargetColumn = piece.TargetColumn + 1
 						Value2 = Value2 + FigValue
 					End If
 				End If
@@ -214,21 +214,21 @@ Partial Module BoardEngine
 		Next
 	End Sub
 
-	Public Sub TallyMaterial(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
-		If move.Counter = Color Then
-			Value1 = Value1 + (move.Side * 2)
+	Public Sub TallyMaterial(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+		If piece.Counter = Color Then
+			Value1 = Value1 + (piece.Side * 2)
 		Else
-			Value2 = Value2 + (move.Side * 2)
+			Value2 = Value2 + (piece.Side * 2)
 		End If
 	End Sub
 
-	Public Sub ShowStatus(ByVal Txt As String, ByVal a As Short)
+	Public Sub ShowStatus(ByVal Txt As String, ByVal Color As Short)
 		Dim ActionText As String
 
 		TextEntry.AppendInput(Txt)
 
 		' Any value other than -1 is reported as White.
-		If a = -1 Then
+		If Color = -1 Then
 			ActionText = "Black "
 			TextEntry.AppendInput(ActionText)
 		Else
@@ -434,44 +434,44 @@ Partial Module BoardEngine
 	Public Function ScoreMove(ByVal Color As Short) As Long
 		Dim i As Byte
 		Dim Moves1 As Short
-		Dim Flag1 As Integer
-		Dim Flag2 As Integer
-		Dim Region1 As Integer
-		Dim Region2 As Integer
-		Dim Column1 As Integer
-		Dim Column2 As Integer
-		Dim Line1 As Integer
-		Dim Line2 As Integer
+		Dim Attacks1 As Integer
+		Dim Attacks2 As Integer
+		Dim Guarded1 As Integer
+		Dim Guarded2 As Integer
+		Dim Unguarded1 As Integer
+		Dim Unguarded2 As Integer
+		Dim Material1 As Integer
+		Dim Material2 As Integer
 		Dim Moves2 As Short
 		Dim Text As String
 
 		Try
 			For i = 1 To 32
 				If Pieces(i).IsActive Then
-					TallyMaterial(Pieces(i), Color, Line1, Line2)
+					TallyMaterial(Pieces(i), Color, Material1, Material2)
 					TallyMobility(Pieces(i), Color, Moves1, Moves2)
-					TallyAttacks(Pieces(i), Color, Flag1, Flag2)
-					TallyGuarded(Pieces(i), Color, Region1, Region2)
+					TallyAttacks(Pieces(i), Color, Attacks1, Attacks2)
+					TallyGuarded(Pieces(i), Color, Guarded1, Guarded2)
 				End If
 			Next i
 
-			TallyUnguarded(Color, Column1, Column2)
+			TallyUnguarded(Color, Unguarded1, Unguarded2)
 
 			If History.GetEnabled() Then
-				Text = "" & Column1 & "" & Column2 & "Black "
+				Text = "" & Unguarded1 & "" & Unguarded2 & "Black "
 				TextEntry.AppendInput(Text)
-				Text = "" & Line1 & "" & Line2 & "" & Moves1 & "" & Moves2 & "" & Flag1 & "" & Flag2 & "" & Region1 & "" & Region2 & ""
+				Text = "" & Material1 & "" & Material2 & "" & Moves1 & "" & Moves2 & "" & Attacks1 & "" & Attacks2 & "" & Guarded1 & "" & Guarded2 & ""
 				TextEntry.AppendInput(Text)
 			End If
 
 			If Moves1 = 0 Then
 				ScoreMove = Long.MinValue
 			Else
-				ScoreMove = Flag1 * 1 - Flag2 * 1
-				ScoreMove = ScoreMove + Line1 * 2 - Line2 * 1
-				ScoreMove = ScoreMove + Region1 * 1 - Region2 * 1
+				ScoreMove = Attacks1 * 1 - Attacks2 * 1
+				ScoreMove = ScoreMove + Material1 * 2 - Material2 * 1
+				ScoreMove = ScoreMove + Guarded1 * 1 - Guarded2 * 1
 				ScoreMove = ScoreMove + Moves1 * 4 - Moves2
-				ScoreMove = ScoreMove - Column1 * 5 + Column2 * 1
+				ScoreMove = ScoreMove - Unguarded1 * 5 + Unguarded2 * 1
 			End If
 		Catch ex As Exception
 			MsgBox("Game corrupt: resulting error: #" & ex.Message, MsgBoxStyle.OkOnly, Nothing)
