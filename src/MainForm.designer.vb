@@ -62,18 +62,18 @@ Partial Class MainForm
     Friend WithEvents HelpMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ManualMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UndoItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HintItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToggleFirstItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToggleThirdItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlackPlayerItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WhitePlayerItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenManualItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TileMarkItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CastlingItem As System.Windows.Forms.ToolStripMenuItem
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.ToolTips = New System.Windows.Forms.ToolTip(Me.components)
         Me.TileMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.TileMarkItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CastlingItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CheckTimer = New System.Windows.Forms.Timer(Me.components)
         Me.StatusBar = New System.Windows.Forms.StatusStrip
         Me.StatusLabelOne = New System.Windows.Forms.ToolStripStatusLabel
@@ -85,10 +85,10 @@ Partial Class MainForm
         Me.EditMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.UndoItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.AboutItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LogItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HintItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToggleFirstItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToggleThirdItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.BlackPlayerItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.WhitePlayerItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ManualMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenManualItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DragImage = New System.Windows.Forms.PictureBox
@@ -165,16 +165,16 @@ Partial Class MainForm
         'TileMenu
         '
         Me.TileMenu.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.TileMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TileMarkItem})
+        Me.TileMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CastlingItem})
         Me.TileMenu.Name = StringDecoder.GetString(1046112659)
         Me.TileMenu.Size = New System.Drawing.Size(107, 26)
         Me.TileMenu.Tag = ""
         '
-        'TileMarkItem
+        'CastlingItem
         '
-        Me.TileMarkItem.Name = StringDecoder.GetString(1046112683)
-        Me.TileMarkItem.Size = New System.Drawing.Size(106, 22)
-        Me.TileMarkItem.Text = StringDecoder.GetString(1046112708)
+        Me.CastlingItem.Name = StringDecoder.GetString(1046112683)
+        Me.CastlingItem.Size = New System.Drawing.Size(106, 22)
+        Me.CastlingItem.Text = StringDecoder.GetString(1046112708)
         '
         'CheckTimer
         '
@@ -249,16 +249,16 @@ Partial Class MainForm
         '
         'HelpMenu
         '
-        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutItem, Me.HintItem, Me.ToggleFirstItem, Me.ToggleThirdItem})
+        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LogItem, Me.HintItem, Me.BlackPlayerItem, Me.WhitePlayerItem})
         Me.HelpMenu.Name = StringDecoder.GetString(1046113003)
         Me.HelpMenu.Size = New System.Drawing.Size(46, 20)
         Me.HelpMenu.Text = StringDecoder.GetString(1046113032)
         '
-        'AboutItem
+        'LogItem
         '
-        Me.AboutItem.Name = StringDecoder.GetString(1046113045)
-        Me.AboutItem.Size = New System.Drawing.Size(157, 22)
-        Me.AboutItem.Text = StringDecoder.GetString(1046113076)
+        Me.LogItem.Name = StringDecoder.GetString(1046113045)
+        Me.LogItem.Size = New System.Drawing.Size(157, 22)
+        Me.LogItem.Text = StringDecoder.GetString(1046113076)
         '
         'HintItem
         '
@@ -266,17 +266,17 @@ Partial Class MainForm
         Me.HintItem.Size = New System.Drawing.Size(157, 22)
         Me.HintItem.Text = StringDecoder.GetString(1046113119)
         '
-        'ToggleFirstItem
+        'BlackPlayerItem
         '
-        Me.ToggleFirstItem.Name = StringDecoder.GetString(1046113131)
-        Me.ToggleFirstItem.Size = New System.Drawing.Size(157, 22)
-        Me.ToggleFirstItem.Text = StringDecoder.GetString(1046113163)
+        Me.BlackPlayerItem.Name = StringDecoder.GetString(1046113131)
+        Me.BlackPlayerItem.Size = New System.Drawing.Size(157, 22)
+        Me.BlackPlayerItem.Text = StringDecoder.GetString(1046113163)
         '
-        'ToggleThirdItem
+        'WhitePlayerItem
         '
-        Me.ToggleThirdItem.Name = StringDecoder.GetString(1046113180)
-        Me.ToggleThirdItem.Size = New System.Drawing.Size(157, 22)
-        Me.ToggleThirdItem.Text = StringDecoder.GetString(1046113215)
+        Me.WhitePlayerItem.Name = StringDecoder.GetString(1046113180)
+        Me.WhitePlayerItem.Size = New System.Drawing.Size(157, 22)
+        Me.WhitePlayerItem.Text = StringDecoder.GetString(1046113215)
         '
         'ManualMenu
         '

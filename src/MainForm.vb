@@ -58,14 +58,14 @@ Partial Class MainForm
 
     ' Lets the engine play until it is the player's turn again
     Public Sub ProcessTurn()
-        Dim GameNum, i As Byte
+        Dim BestPiece, BestMove As Byte
         Dim GameAvailable As Boolean
 
         Do
-            Call BoardEngine.FindBestMove(GameNum, i)
+            Call BoardEngine.FindBestMove(BestPiece, BestMove)
             ' A result outside 1..32 means the engine found no move. Clearing History's flag ends
             ' this loop and blocks further engine turns until a new game.
-            If GameNum < 1 Or GameNum > 32 Then
+            If BestPiece < 1 Or BestPiece > 32 Then
                 If BoardEngine.IsInCheck(BoardEngine.TurnSign) Then
                     MsgBox(StringDecoder.GetString(1046114152))
                 Else
@@ -74,7 +74,7 @@ Partial Class MainForm
                 BoardEngine.History.SetDirty(False)           ' Disallow Undoing
                 CheckTimer.Enabled = False                  ' Stop Timer
             Else
-                Call BoardEngine.PlayMove(GameNum, i)
+                Call BoardEngine.PlayMove(BestPiece, BestMove)
                 BoardEngine.TurnSign = -BoardEngine.TurnSign
             End If
             ' Shows a message when both flags are off.
@@ -118,8 +118,8 @@ Partial Class MainForm
         ' With TurnSign = 1, HumanPlays(2) is the flag checked, and it starts True, so the
         ' engine does not open the game.
         BoardEngine.HumanPlays(2) = True
-        ToggleFirstItem.Checked = BoardEngine.HumanPlays(0)
-        ToggleThirdItem.Checked = BoardEngine.HumanPlays(2)
+        BlackPlayerItem.Checked = BoardEngine.HumanPlays(0)
+        WhitePlayerItem.Checked = BoardEngine.HumanPlays(2)
         BoardEngine.TurnSign = 1
         StatusBar.Items(StringDecoder.GetString(1046112740)).Text = String.Empty
         StatusBar.Items(StringDecoder.GetString(1046112766)).Text = String.Empty
@@ -282,7 +282,7 @@ Partial Class MainForm
 
 #Region "Draw Board"
     ' Request to Redraw the whole board
-    Private Sub PlaceObject(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub PaintBoard(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         DrawBoard(e.Graphics)
     End Sub
 
@@ -338,7 +338,7 @@ Partial Class MainForm
         End If
     End Sub
 
-    Private Sub TileMarkItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TileMarkItem.Click
+    Private Sub CastlingItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CastlingItem.Click
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = Array.IndexOf(BoardEngine.Pictures, TileMenu.SourceControl)
@@ -412,7 +412,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub AboutItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutItem.Click
+    Private Sub LogItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogItem.Click
         TextViewForm.GetInstance().Show()
     End Sub
 
@@ -425,18 +425,18 @@ Partial Class MainForm
         End If
     End Sub
 
-    Private Sub ToggleFirstItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleFirstItem.Click
+    Private Sub BlackPlayerItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BlackPlayerItem.Click
         BoardEngine.HumanPlays(0) = Not BoardEngine.HumanPlays(0)
-        ToggleFirstItem.Checked = BoardEngine.HumanPlays(0)
+        BlackPlayerItem.Checked = BoardEngine.HumanPlays(0)
         ' After a toggle, the engine starts at once if the side to move is no longer flagged.
         If BoardEngine.History.GetDirty() And Not BoardEngine.HumanPlays(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If
     End Sub
 
-    Private Sub ToggleThirdItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleThirdItem.Click
+    Private Sub WhitePlayerItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WhitePlayerItem.Click
         BoardEngine.HumanPlays(2) = Not BoardEngine.HumanPlays(2)
-        ToggleThirdItem.Checked = BoardEngine.HumanPlays(2)
+        WhitePlayerItem.Checked = BoardEngine.HumanPlays(2)
         If BoardEngine.History.GetDirty() And Not BoardEngine.HumanPlays(1 + BoardEngine.TurnSign) Then
             ProcessTurn()
         End If

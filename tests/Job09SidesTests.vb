@@ -5,14 +5,14 @@ Public Class Job09SidesTests
         Dim form As MainForm = Game.NewGame()
         Dim before As Integer = BoardEngine.History.GetCount()
 
-        form.ToggleFirstItem.PerformClick()
+        form.BlackPlayerItem.PerformClick()
         Assert.True(BoardEngine.HumanPlays(0))
-        Assert.True(form.ToggleFirstItem.Checked)
+        Assert.True(form.BlackPlayerItem.Checked)
         Assert.Equal(before, BoardEngine.History.GetCount())
 
-        form.ToggleThirdItem.PerformClick()
+        form.WhitePlayerItem.PerformClick()
         Assert.False(BoardEngine.HumanPlays(2))
-        Assert.False(form.ToggleThirdItem.Checked)
+        Assert.False(form.WhitePlayerItem.Checked)
         Assert.Equal(before + 1, BoardEngine.History.GetCount())
         Assert.InRange(CInt(BoardEngine.History.Peek().Piece), 1, 16)
         Assert.Equal(-1, BoardEngine.TurnSign)

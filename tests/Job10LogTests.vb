@@ -6,7 +6,7 @@ Public Class Job10LogTests
         Game.Drag(13, 5, 4)
         form.CheckTimer.Enabled = False
 
-        form.AboutItem.PerformClick()
+        form.LogItem.PerformClick()
 
         Dim log As TextViewForm = TextViewForm.GetInstance()
         Assert.True(log.Visible)
