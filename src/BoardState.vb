@@ -7,9 +7,9 @@ Module BoardState
         Return lastId
     End Function
 
-    Sub SetCell(ByRef x As Byte, ByRef y As Byte, ByRef farbe As Byte, ByRef bauer As Short)
-        Cells(x, y, 0) = farbe
-        Cells(x, y, 1) = bauer
+    Sub SetCell(ByRef x As Byte, ByRef y As Byte, ByRef index As Byte, ByRef side As Short)
+        Cells(x, y, 0) = index
+        Cells(x, y, 1) = side
     End Sub
     Function GetCell(ByRef x As Short, ByRef y As Short, ByRef farbe As Short) As Short
         ' Off-board squares return farbe, so a ray past the edge reads as occupied when farbe is

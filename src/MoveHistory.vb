@@ -4,49 +4,49 @@
 ''' </summary>
 Public NotInheritable Class MoveHistory
 
-    Private erg(200) As BoardPosition
+    Private positions(200) As BoardPosition
 
     Private ctr As Short
-    Private white As Boolean
-    Private ready As Boolean
+    Private dirty As Boolean
+    Private enabled As Boolean
 
     Sub New()
-        ready = False
+        enabled = False
         ctr = 0
     End Sub
     Public Function GetCount() As Integer
         Return (ctr)
     End Function
     Public Function GetEnabled() As Boolean
-        Return (ready)
+        Return (enabled)
     End Function
     Public Sub SetEnabled(ByVal wert As Boolean)
-        ready = wert
+        enabled = wert
     End Sub
     Public Function GetMove(ByVal index As Integer) As BoardPosition
-        Return (erg(index))
+        Return (positions(index))
     End Function
     Public Function GetDirty() As Boolean
-        Return (white)
+        Return (dirty)
     End Function
     Public Sub SetDirty(ByVal wert As Boolean)
-        white = wert
+        dirty = wert
     End Sub
-    Public Sub Push(ByVal wr As BoardPosition)
+    Public Sub Push(ByVal position As BoardPosition)
         ' A fresh BoardPosition is stored, so the stack entry is never the caller's object itself.
-        Dim newg As New BoardPosition
-        newg.Piece = wr.Piece
-        newg.FromRow = wr.FromRow
-        newg.FromColumn = wr.FromColumn
-        newg.ToRow = wr.ToRow
-        newg.ToColumn = wr.ToColumn
-        newg.Captured = wr.Captured
-        newg.CapturedRow = wr.CapturedRow
-        newg.CapturedColumn = wr.CapturedColumn
-        newg.SecondRow = wr.SecondRow
-        newg.SecondColumn = wr.SecondColumn
-        newg.Promotion = wr.Promotion
-        erg(ctr) = newg
+        Dim copy As New BoardPosition
+        copy.Piece = position.Piece
+        copy.FromRow = position.FromRow
+        copy.FromColumn = position.FromColumn
+        copy.ToRow = position.ToRow
+        copy.ToColumn = position.ToColumn
+        copy.Captured = position.Captured
+        copy.CapturedRow = position.CapturedRow
+        copy.CapturedColumn = position.CapturedColumn
+        copy.SecondRow = position.SecondRow
+        copy.SecondColumn = position.SecondColumn
+        copy.Promotion = position.Promotion
+        positions(ctr) = copy
         ctr = ctr + 1
     End Sub
     ''' <summary>
@@ -54,12 +54,12 @@ Public NotInheritable Class MoveHistory
     ''' </summary>
     Public Sub Pop()                             '-1 da sonst SigFehler
         ctr = ctr - 1                             'zeigt auf letztes element unnötig
-        Dim help As BoardPosition = erg(ctr)
+        Dim help As BoardPosition = positions(ctr)
     End Sub
     Public Function Peek() As BoardPosition
         Try
             ' On an empty stack, index -1 throws; the handler shows a message and returns Nothing.
-            Return erg(ctr - 1)
+            Return positions(ctr - 1)
         Catch
             MsgBox("ctr<0 lr (letzter Zug)")
             Return Nothing

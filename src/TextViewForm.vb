@@ -1,19 +1,18 @@
 Friend NotInheritable Class TextViewForm
 
-    Private m_options As New My.MySettings
-    Private Shared changelog As TextViewForm
+    Private Shared defaultInstance As TextViewForm
     Private Shared DefInstanceBlocked As Boolean
 
     Public Sub New()
         MyBase.New()
-        If changelog Is Nothing Then
+        If defaultInstance Is Nothing Then
             If DefInstanceBlocked Then
-                changelog = Me
+                defaultInstance = Me
             Else
                 Try
                     'For the start-up form, the first instance created is the default instance.
                     If System.Reflection.Assembly.GetExecutingAssembly().EntryPoint.DeclaringType Is Me.GetType() Then
-                        changelog = Me
+                        defaultInstance = Me
                     End If
                 Catch
                 End Try
@@ -23,18 +22,18 @@ Friend NotInheritable Class TextViewForm
     End Sub
 
     Public Shared Function GetInstance() As TextViewForm
-        If changelog Is Nothing OrElse changelog.IsDisposed Then
+        If defaultInstance Is Nothing OrElse defaultInstance.IsDisposed Then
             ' Blocking makes the constructor take this new form as the shared instance without the
             ' entry-point check. A closed, disposed form is replaced the same way.
             DefInstanceBlocked = True
-            changelog = New TextViewForm
+            defaultInstance = New TextViewForm
             DefInstanceBlocked = False
         End If
-        GetInstance = changelog
+        GetInstance = defaultInstance
     End Function
 
     Public Shared Sub SetInstance(ByVal Value As TextViewForm)
-        changelog = Value
+        defaultInstance = Value
     End Sub
 
 End Class
