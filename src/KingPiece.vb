@@ -16,14 +16,12 @@ Public NotInheritable Class KingPiece
     ''' col-1), (row-1, col), (row-1, col+1). Callers that read the slots by index see this order.
     ''' </summary>
     Public Overrides Function GenerateMoves() As Byte
-        ' Nothing makes this 0 for a Byte. With at most eight neighbours, the count stays between
-        ' 0 and 8 and cannot overflow.
-        Dim count As Byte = Nothing
-        Dim active As Boolean = IsActive
+        ' With at most eight neighbours, the count stays between 0 and 8 and cannot overflow.
+        Dim count As Byte = 0
         ' When the piece is not active, no square is examined and the method returns 0.
-        If active Then
+        If IsActive Then
             Dim targetRow As Short = Row
-            Dim targetColumn As Short = CShort(Column + 1)
+            Dim targetColumn As Short = Column + 1
             ' The range check runs before GetCell, so GetCell only ever sees coordinates from 1 to
             ' 8. The CByte conversions below therefore cannot overflow. Example: a king at row 1,
             ' column 8 keeps only (1,7), (2,7) and (2,8), giving at most 3 entries.
@@ -36,120 +34,120 @@ Public NotInheritable Class KingPiece
                 If cell <> Counter Then
                     ' Count is raised before writing, so slots are numbered from 1, and slot count
                     ' always holds the newest entry.
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     ' The flag is the only thing that separates an entry on a -Counter square from
                     ' one on any other square. Both get the same row and column.
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
-            targetRow = CShort(Row + 1)
-            targetColumn = CShort(Column + 1)
+            targetRow = Row + 1
+            targetColumn = Column + 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
-            targetRow = CShort(Row + 1)
+            targetRow = Row + 1
             targetColumn = Column
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
-            targetRow = CShort(Row + 1)
-            targetColumn = CShort(Column - 1)
+            targetRow = Row + 1
+            targetColumn = Column - 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
             targetRow = Row
-            targetColumn = CShort(Column - 1)
+            targetColumn = Column - 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
-            targetRow = CShort(Row - 1)
-            targetColumn = CShort(Column - 1)
+            targetRow = Row - 1
+            targetColumn = Column - 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
-            targetRow = CShort(Row - 1)
+            targetRow = Row - 1
             targetColumn = Column
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
-            targetRow = CShort(Row - 1)
-            targetColumn = CShort(Column + 1)
+            targetRow = Row - 1
+            targetColumn = Column + 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell <> Counter Then
-                    count += CByte(1)
+                    count += 1
                     SetMoveRow(count, CByte(targetRow))
                     SetMoveColumn(count, CByte(targetColumn))
                     If (cell = -Counter) Then
-                        SetMoveFlag(count, CByte(2))
+                        SetMoveFlag(count, 2)
                     Else
-                        SetMoveFlag(count, CByte(1))
+                        SetMoveFlag(count, 1)
                     End If
                 End If
             End If
@@ -161,94 +159,93 @@ Public NotInheritable Class KingPiece
     End Function
 
     Public Overrides Function GenerateCaptures() As Byte
-        Dim count As Byte = Nothing
-        Dim active As Boolean = IsActive
-        If active Then
+        Dim count As Byte = 0
+        If IsActive Then
             Dim targetRow As Short = Row
-            Dim targetColumn As Short = CShort(Column + 1)
+            Dim targetColumn As Short = Column + 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 ' This is the inverse of the move test. Only squares where GetCell returns exactly
                 ' Counter are recorded, which are the same squares GenerateMoves skips.
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row + 1)
-            targetColumn = CShort(Column + 1)
+            targetRow = Row + 1
+            targetColumn = Column + 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row + 1)
+            targetRow = Row + 1
             targetColumn = Column
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row + 1)
-            targetColumn = CShort(Column - 1)
+            targetRow = Row + 1
+            targetColumn = Column - 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row)
-            targetColumn = CShort(Column - 1)
+            targetRow = Row
+            targetColumn = Column - 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row - 1)
-            targetColumn = CShort(Column - 1)
+            targetRow = Row - 1
+            targetColumn = Column - 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row - 1)
-            targetColumn = CShort(Column)
+            targetRow = Row - 1
+            targetColumn = Column
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
                 End If
             End If
-            targetRow = CShort(Row - 1)
-            targetColumn = CShort(Column + 1)
+            targetRow = Row - 1
+            targetColumn = Column + 1
             If ((targetRow >= 1) And (targetRow <= 8)) And ((targetColumn >= 1) And (targetColumn <= 8)) Then
                 Dim cell As Short = BoardState.GetCell(targetRow, targetColumn, Counter)
                 If cell = Counter Then
-                    count += CByte(1)
+                    count += 1
 
                     SetCaptureRow(count, CByte(targetRow))
                     SetCaptureColumn(count, CByte(targetColumn))
