@@ -247,7 +247,6 @@ Public NotInheritable Class Bishop
             End While
 
         End If
-        Me.GetMoveRow(ctr)
         Return ctr
     End Function
 
