@@ -1,4 +1,4 @@
-Public Class Job06UndoTests
+Public Class UndoTests
 
     <Fact>
     Public Sub UndoAfterACapturePutsBothPiecesBackAndReturnsTheTurn()

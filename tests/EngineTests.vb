@@ -1,4 +1,4 @@
-Public Class Job03EngineTests
+Public Class EngineTests
 
     ''' <summary>Every (piece, file, rank) that the side's pieces generate in this position.</summary>
     Private Shared Function Moves(ByVal side As Integer) As List(Of String)

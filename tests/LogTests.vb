@@ -1,4 +1,4 @@
-Public Class Job10LogTests
+Public Class LogTests
 
     <Fact>
     Public Sub TheLogWindowHoldsTheMovesItsLast2048CharactersAndClearsOnL()

@@ -1,4 +1,4 @@
-Public Class Job08HintTests
+Public Class HintTests
 
     <Fact>
     Public Sub HintPlaysTheMoveForTheSideToMove()

@@ -1,4 +1,4 @@
-Public Class Job02MoveTests
+Public Class MoveTests
 
     <Fact>
     Public Sub DragAndDropMovesThePawnAndPassesTheTurn()

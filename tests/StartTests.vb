@@ -1,4 +1,4 @@
-Public Class Job01StartTests
+Public Class StartTests
 
     <Fact>
     Public Sub StartStandsThe32PiecesOnTheirSquares()

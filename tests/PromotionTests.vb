@@ -1,4 +1,4 @@
-Public Class Job04PromotionTests
+Public Class PromotionTests
 
     <Fact>
     Public Sub APawnDroppedOnTheLastRankBecomesAQueenThatMovesAlongLinesAndDiagonals()

@@ -1,4 +1,4 @@
-Public Class Job07NewGameTests
+Public Class NewGameTests
 
     <Fact>
     Public Sub NewGameStandsAll32PiecesOnTheirStartSquaresWhiteToMove()

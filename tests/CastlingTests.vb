@@ -1,4 +1,4 @@
-Public Class Job05CastlingTests
+Public Class CastlingTests
 
     <Fact>
     Public Sub ResolveTurnPutsTheH1RookOnF1AndTheKingOnG1()

@@ -1,4 +1,4 @@
-Public Class Job09SidesTests
+Public Class SidesTests
 
     <Fact>
     Public Sub HandingWhiteToTheEngineMakesItMoveAtOnceAndStopAtBlack()

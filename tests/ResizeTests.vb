@@ -1,4 +1,4 @@
-Public Class Job12ResizeTests
+Public Class ResizeTests
 
     <Fact>
     Public Sub AfterAResizeTheTilesStandOnTheirSquaresAtTheNewSize()

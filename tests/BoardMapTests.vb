@@ -1,4 +1,4 @@
-Public Class Job14BoardMapTests
+Public Class BoardMapTests
 
     <Fact>
     Public Sub TheBoardMapGoesToTheDebugOutputRank8First()
