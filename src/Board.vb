@@ -41,7 +41,7 @@ Public NotInheritable Class Board
 	End Sub
 
 	''' <summary>
-	''' 0 means an empty square, anything else an index into Pieces.
+	''' 0 means an empty square, anything else an index into Cells.
 	''' </summary>
 	Public Function GetCount(ByRef x As Byte, ByRef y As Byte) As Integer
 		Return BoardState.Cells(x, y, 0)

@@ -10,7 +10,7 @@ Partial Module BoardEngine
                 cellIndex = Board.GetCount(col, CByte(9 - row))
                 If cellIndex > 0 Then
                     ' The cell must report the column and row it was looked up by.
-                    If Not (Pieces(cellIndex).Row = col) Or Not (Pieces(cellIndex).Column = 9 - row) Then
+                    If Not (Cells(cellIndex).Row = col) Or Not (Cells(cellIndex).Column = 9 - row) Then
                         Debugger.Break()
                     End If
                 End If

@@ -12,7 +12,7 @@ Partial Module BoardEngine
 	Public TurnSign As Short
 	'width of a board square, in pixels
 	Public CellWidth As Integer = 32
-	Public Pieces(32) As ChessPiece
+	Public Cells(32) As ChessPiece
 	Public Pictures(32) As System.Windows.Forms.PictureBox
 	Public History As New MoveHistory
 	Public HumanPlays(2) As Boolean
@@ -25,14 +25,14 @@ Partial Module BoardEngine
 		Dim MovedFigure As New BoardPosition
 
 		'move initialization
-		Pieces(Piece).GenerateMoves()
+		Cells(Piece).GenerateMoves()
 		MovedFigure.Piece = Piece
-		MovedFigure.FromRow = Pieces(Piece).Row
-		MovedFigure.FromColumn = Pieces(Piece).Column
-		MovedFigure.ToRow = Pieces(Piece).GetMoveRow(MoveNumber)
-		MovedFigure.ToColumn = Pieces(Piece).GetMoveColumn(MoveNumber)
+		MovedFigure.FromRow = Cells(Piece).Row
+		MovedFigure.FromColumn = Cells(Piece).Column
+		MovedFigure.ToRow = Cells(Piece).GetMoveRow(MoveNumber)
+		MovedFigure.ToColumn = Cells(Piece).GetMoveColumn(MoveNumber)
 
-		' Captured holds the index in Pieces of the piece on the target square, or 0 when the
+		' Captured holds the index in Cells of the piece on the target square, or 0 when the
 		' square is empty.
 		MovedFigure.Captured = Board.GetCount(MovedFigure.ToRow, MovedFigure.ToColumn)
 
@@ -46,9 +46,9 @@ Partial Module BoardEngine
 			Beep()
 		End If
 
-		Pieces(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
+		Cells(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
 
-		' The piece keeps its index in Pieces and Pictures when replaced, so RefreshTile below
+		' The piece keeps its index in Cells and Pictures when replaced, so RefreshTile below
 		' redraws the new object.
 		If IsPromotion(MovedFigure.Piece, MovedFigure.ToColumn) Then
 			PromoteToQueen(MovedFigure.Piece)
@@ -60,9 +60,9 @@ Partial Module BoardEngine
 		My.Forms.MainForm.RefreshTile(MovedFigure.Piece)
 
 		' Chr(96 + row) turns rows 1 to 8 into letters a to h, so row 5, column 2 shows as "e2".
-		My.Forms.MainForm.StatusLabelOne.Text = "Zug von: " & Pieces(MovedFigure.Piece).Name & Chr(96 + MovedFigure.FromRow) & MovedFigure.FromColumn
-		My.Forms.MainForm.StatusLabelTwo.Text = "Nach: " & Pieces(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn
-		ShowStatus(Pieces(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn, Pieces(MovedFigure.Piece).Counter)
+		My.Forms.MainForm.StatusLabelOne.Text = "Zug von: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.FromRow) & MovedFigure.FromColumn
+		My.Forms.MainForm.StatusLabelTwo.Text = "Nach: " & Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn
+		ShowStatus(Cells(MovedFigure.Piece).Name & Chr(96 + MovedFigure.ToRow) & MovedFigure.ToColumn, Cells(MovedFigure.Piece).Counter)
 
 		IsInCheck(-TurnSign)
 	End Sub
@@ -86,15 +86,15 @@ Partial Module BoardEngine
 			MovedFigure.SecondRow = 7
 		End If
 
-		Pieces(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
-		Pieces(MovedFigure.Captured).TryMoveTo(MovedFigure.SecondRow, MovedFigure.SecondColumn)
+		Cells(MovedFigure.Piece).TryMoveTo(MovedFigure.ToRow, MovedFigure.ToColumn)
+		Cells(MovedFigure.Captured).TryMoveTo(MovedFigure.SecondRow, MovedFigure.SecondColumn)
 
 		' If the result is rejected, both pieces go back and nothing is pushed, so the same side
 		' keeps the turn.
 		If IsInCheck(TurnSign) Then
 			MsgBox("Keine gültige Zugentscheidung", MsgBoxStyle.OkOnly, Nothing)
-			Pieces(MovedFigure.Piece).TryMoveTo(MovedFigure.FromRow, MovedFigure.FromColumn)
-			Pieces(MovedFigure.Captured).TryMoveTo(MovedFigure.CapturedRow, MovedFigure.CapturedColumn)
+			Cells(MovedFigure.Piece).TryMoveTo(MovedFigure.FromRow, MovedFigure.FromColumn)
+			Cells(MovedFigure.Captured).TryMoveTo(MovedFigure.CapturedRow, MovedFigure.CapturedColumn)
 		Else
 			History.Push(MovedFigure)
 			TurnSign = -TurnSign
@@ -132,16 +132,16 @@ Partial Module BoardEngine
 
 		For c = 1 To Count
 			Fig = Board.GetCount(piece.GetCaptureRow(c), piece.GetCaptureColumn(c))
-			FigValue = Pieces(Fig).Side
-			Pieces(Fig).TargetRow = Pieces(Fig).TargetRow + 1
+			FigValue = Cells(Fig).Side
+			Cells(Fig).TargetRow = Cells(Fig).TargetRow + 1
 
 			' A target only adds its value once its TargetColumn is nonzero, which TallyAttacks
 			' raises.
-			If Pieces(Fig).TargetColumn = 0 Then
+			If Cells(Fig).TargetColumn = 0 Then
 				FigValue = 0
 			End If
 
-			If Pieces(Fig).Name = vbNullString Then
+			If Cells(Fig).Name = vbNullString Then
 				FigValue = 0
 			End If
 
@@ -168,10 +168,10 @@ Partial Module BoardEngine
 			For PiecePos = 1 To Count
 				If piece.GetMoveFlag(PiecePos) = 2 Then
 					attacked = Board.GetCount(piece.GetMoveRow(PiecePos), piece.GetMoveColumn(PiecePos))
-					FigValue = Pieces(attacked).Side
+					FigValue = Cells(attacked).Side
 
 					If piece.Counter = Color Then
-						If piece.Side < Pieces(attacked).Side Then
+						If piece.Side < Cells(attacked).Side Then
 							Value1 = Value1 + FigValue
 						Else
 							Value1 = Value1 + FigValue * 4
@@ -196,17 +196,17 @@ Partial Module BoardEngine
 		Dim i As Byte
 
 		For i = 1 To 32
-			If Pieces(i).IsActive Then
-				If Pieces(i).Counter = color Then
-					If Pieces(i).TargetRow = 0 Then
-						If Pieces(i).Name <> vbNullString Then
-							Value1 = Value1 + (Pieces(i).Side * 2)
+			If Cells(i).IsActive Then
+				If Cells(i).Counter = color Then
+					If Cells(i).TargetRow = 0 Then
+						If Cells(i).Name <> vbNullString Then
+							Value1 = Value1 + (Cells(i).Side * 2)
 						End If
 					End If
 				Else
-					If Pieces(i).Name <> vbNullString Then
-						If Pieces(i).TargetRow = 0 Then
-							Value2 = Value2 + (Pieces(i).Side * 2)
+					If Cells(i).Name <> vbNullString Then
+						If Cells(i).TargetRow = 0 Then
+							Value2 = Value2 + (Cells(i).Side * 2)
 						End If
 					End If
 				End If
@@ -263,13 +263,13 @@ Partial Module BoardEngine
 		End If
 
 		For i = FirstPiece To LastPiece
-			If Pieces(i).IsActive Then
-				Count = Pieces(i).GenerateMoves()
+			If Cells(i).IsActive Then
+				Count = Cells(i).GenerateMoves()
 				If Count > 0 Then
 					For j = 1 To Count
 						Board.SaveSnapshot()
-						CapturePieceInSearch(Pieces(i).GetMoveRow(j), Pieces(i).GetMoveColumn(j))
-						Pieces(i).SelectMove(j)
+						CapturePieceInSearch(Cells(i).GetMoveRow(j), Cells(i).GetMoveColumn(j))
+						Cells(i).SelectMove(j)
 						Value = ScoreMove(TurnSign)
 						If IsInCheck(-TurnSign) Then
 							Value = Value + 1
@@ -280,12 +280,12 @@ Partial Module BoardEngine
 						' GenerateMoves rebuilds move j.
 						Board.RestoreSnapshot()
 						InitializePieces()
-						Pieces(i).GenerateMoves()
-						If Pieces(i).GetMoveFlag(j) = 2 Then
+						Cells(i).GenerateMoves()
+						If Cells(i).GetMoveFlag(j) = 2 Then
 							' A capture adds the target's Side squared, so Side 5 adds 25.
-							Value = Value + Pieces(Board.GetCount(Pieces(i).GetMoveRow(j), Pieces(i).GetMoveColumn(j))).Side ^ 2
+							Value = Value + Cells(Board.GetCount(Cells(i).GetMoveRow(j), Cells(i).GetMoveColumn(j))).Side ^ 2
 						End If
-						If IsPromotion(i, Pieces(i).GetMoveColumn(j)) Then
+						If IsPromotion(i, Cells(i).GetMoveColumn(j)) Then
 							Value = Value + 10
 						End If
 						' Moves that leave InCheck set are never chosen. If all are excluded,
@@ -325,13 +325,13 @@ Partial Module BoardEngine
 			End If
 
 			For id = i To j
-				CountMovableFigures = Pieces(id).GenerateMoves()
+				CountMovableFigures = Cells(id).GenerateMoves()
 
 				If CountMovableFigures > 0 Then
 					For pie = 1 To CountMovableFigures
-						If Pieces(id).GetMoveFlag(pie) > 1 Then
-							b = Board.GetCount(Pieces(id).GetMoveRow(pie), Pieces(id).GetMoveColumn(pie))
-							If Pieces(b).Name = vbNullString Then
+						If Cells(id).GetMoveFlag(pie) > 1 Then
+							b = Board.GetCount(Cells(id).GetMoveRow(pie), Cells(id).GetMoveColumn(pie))
+							If Cells(b).Name = vbNullString Then
 								IsInCheck = True
 							End If
 						End If
@@ -356,7 +356,7 @@ Partial Module BoardEngine
 			Exit Function
 		End If
 
-		If TurnSign <> Pieces(move.Piece).Counter Then
+		If TurnSign <> Cells(move.Piece).Counter Then
 			IsMoveValid = False
 			Exit Function
 		End If
@@ -367,7 +367,7 @@ Partial Module BoardEngine
 		End If
 
 		If move.Captured > 0 Then
-			If Pieces(move.Piece).Counter = Pieces(move.Captured).Counter Then
+			If Cells(move.Piece).Counter = Cells(move.Captured).Counter Then
 				IsMoveValid = False
 				Exit Function
 			End If
@@ -377,7 +377,7 @@ Partial Module BoardEngine
 	Public Function IsPromotion(ByVal Piece As Byte, ByVal Y As Byte) As Boolean
 		' Pieces other than pawns get the default False. Pawns start in columns 2 and 7, so
 		' columns 1 and 8 are the far ends.
-		If Pieces(Piece).Name = Labels.PrimaryText Then
+		If Cells(Piece).Name = Labels.PrimaryText Then
 			If Y = 1 Or Y = 8 Then
 				IsPromotion = True
 			Else
@@ -396,25 +396,25 @@ Partial Module BoardEngine
 		Dim i As Integer
 
 		For i = 1 To 32
-			Pieces(i).Row = 0
-			Pieces(i).Column = 0
-			Pieces(i).IsActive = False
-			Pieces(i).Counter = 0
-			Pieces(i).TargetRow = 0
-			Pieces(i).TargetColumn = 0
+			Cells(i).Row = 0
+			Cells(i).Column = 0
+			Cells(i).IsActive = False
+			Cells(i).Counter = 0
+			Cells(i).TargetRow = 0
+			Cells(i).TargetColumn = 0
 		Next i
 
 		For x = 1 To 8
 			For y = 1 To 8
 				i = Board.GetCount(x, y)
 				If i > 0 Then
-					Pieces(i).Row = x
-					Pieces(i).Column = y
-					Pieces(i).IsActive = True
+					Cells(i).Row = x
+					Cells(i).Column = y
+					Cells(i).IsActive = True
 					If i > 16 Then
-						Pieces(i).Counter = -1
+						Cells(i).Counter = -1
 					Else
-						Pieces(i).Counter = 1
+						Cells(i).Counter = 1
 					End If
 				End If
 			Next y
@@ -424,11 +424,11 @@ Partial Module BoardEngine
 	Public Sub PromoteToQueen(ByVal Piece As Byte)
 		Dim NewCell As New Queen
 
-		NewCell.Counter = Pieces(Piece).Counter
+		NewCell.Counter = Cells(Piece).Counter
 		NewCell.Phase = Piece
-		NewCell.TryMoveTo(Pieces(Piece).Row, Pieces(Piece).Column)
+		NewCell.TryMoveTo(Cells(Piece).Row, Cells(Piece).Column)
 
-		Pieces(Piece) = NewCell
+		Cells(Piece) = NewCell
 	End Sub
 
 	Public Function ScoreMove(ByVal Color As Short) As Long
@@ -447,11 +447,11 @@ Partial Module BoardEngine
 
 		Try
 			For i = 1 To 32
-				If Pieces(i).IsActive Then
-					TallyMaterial(Pieces(i), Color, Material1, Material2)
-					TallyMobility(Pieces(i), Color, Moves1, Moves2)
-					TallyAttacks(Pieces(i), Color, Attacks1, Attacks2)
-					TallyGuarded(Pieces(i), Color, Guarded1, Guarded2)
+				If Cells(i).IsActive Then
+					TallyMaterial(Cells(i), Color, Material1, Material2)
+					TallyMobility(Cells(i), Color, Moves1, Moves2)
+					TallyAttacks(Cells(i), Color, Attacks1, Attacks2)
+					TallyGuarded(Cells(i), Color, Guarded1, Guarded2)
 				End If
 			Next i
 
@@ -487,59 +487,59 @@ Partial Module BoardEngine
 		For Y = 1 To 32
 			Select Case Y
 				Case 1
-					Pieces(Y) = New Rook
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(1, 1)
+					Cells(Y) = New Rook
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(1, 1)
 					Pictures(1) = My.Forms.MainForm.TileC1R8
 				Case 2
-					Pieces(Y) = New Knight
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(2, 1)
+					Cells(Y) = New Knight
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(2, 1)
 					Pictures(2) = My.Forms.MainForm.TileC2R8
 				Case 3
-					Pieces(Y) = New Bishop
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(3, 1)
+					Cells(Y) = New Bishop
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(3, 1)
 					Pictures(3) = My.Forms.MainForm.TileC3R8
 				Case 4
-					Pieces(Y) = New Queen
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(4, 1)
+					Cells(Y) = New Queen
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(4, 1)
 					Pictures(4) = My.Forms.MainForm.TileC4R8
 				Case 5
-					Pieces(Y) = New KingPiece
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(5, 1)
+					Cells(Y) = New KingPiece
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(5, 1)
 					Pictures(5) = My.Forms.MainForm.TileC5R8
 				Case 6
-					Pieces(Y) = New Bishop
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(6, 1)
+					Cells(Y) = New Bishop
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(6, 1)
 					Pictures(6) = My.Forms.MainForm.TileC6R8
 				Case 7
-					Pieces(Y) = New Knight
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(7, 1)
+					Cells(Y) = New Knight
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(7, 1)
 					Pictures(7) = My.Forms.MainForm.TileC7R8
 				Case 8
-					Pieces(Y) = New Rook
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(8, 1)
+					Cells(Y) = New Rook
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(8, 1)
 					Pictures(8) = My.Forms.MainForm.TileC8R8
 				Case 9 To 16
-					Pieces(Y) = New Pawn
-					Pieces(Y).Counter = 1
-					Pieces(Y).Phase = Y
+					Cells(Y) = New Pawn
+					Cells(Y).Counter = 1
+					Cells(Y).Phase = Y
 					' (Y - 1) Mod 8 + 1 maps pawns 9 to 16 and 17 to 24 onto rows 1 to 8.
-					Pieces(Y).TryMoveTo((Y - 1) Mod 8 + 1, 2)
+					Cells(Y).TryMoveTo((Y - 1) Mod 8 + 1, 2)
 
 					Pictures(9) = My.Forms.MainForm.TileC1R7
 					Pictures(10) = My.Forms.MainForm.TileC2R7
@@ -550,10 +550,10 @@ Partial Module BoardEngine
 					Pictures(15) = My.Forms.MainForm.TileC7R7
 					Pictures(16) = My.Forms.MainForm.TileC8R7
 				Case 17 To 24
-					Pieces(Y) = New Pawn
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo((Y - 1) Mod 8 + 1, 7)
+					Cells(Y) = New Pawn
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo((Y - 1) Mod 8 + 1, 7)
 
 					Pictures(17) = My.Forms.MainForm.TileC1R2
 					Pictures(18) = My.Forms.MainForm.TileC2R2
@@ -564,52 +564,52 @@ Partial Module BoardEngine
 					Pictures(23) = My.Forms.MainForm.TileC7R2
 					Pictures(24) = My.Forms.MainForm.TileC8R2
 				Case 25
-					Pieces(Y) = New Rook
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(1, 8)
+					Cells(Y) = New Rook
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(1, 8)
 					Pictures(25) = My.Forms.MainForm.TileC1R1
 				Case 26
-					Pieces(Y) = New Knight
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(2, 8)
+					Cells(Y) = New Knight
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(2, 8)
 					Pictures(26) = My.Forms.MainForm.TileC2R1
 				Case 27
-					Pieces(Y) = New Bishop
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(3, 8)
+					Cells(Y) = New Bishop
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(3, 8)
 					Pictures(27) = My.Forms.MainForm.TileC3R1
 				Case 28
-					Pieces(Y) = New Queen
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(4, 8)
+					Cells(Y) = New Queen
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(4, 8)
 					Pictures(28) = My.Forms.MainForm.TileC4R1
 				Case 29
-					Pieces(Y) = New KingPiece
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(5, 8)
+					Cells(Y) = New KingPiece
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(5, 8)
 					Pictures(29) = My.Forms.MainForm.TileC5R1
 				Case 30
-					Pieces(Y) = New Bishop
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(6, 8)
+					Cells(Y) = New Bishop
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(6, 8)
 					Pictures(30) = My.Forms.MainForm.TileC6R1
 				Case 31
-					Pieces(Y) = New Knight
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(7, 8)
+					Cells(Y) = New Knight
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(7, 8)
 					Pictures(31) = My.Forms.MainForm.TileC7R1
 				Case 32
-					Pieces(Y) = New Rook
-					Pieces(Y).Counter = -1
-					Pieces(Y).Phase = Y
-					Pieces(Y).TryMoveTo(8, 8)
+					Cells(Y) = New Rook
+					Cells(Y).Counter = -1
+					Cells(Y).Phase = Y
+					Cells(Y).TryMoveTo(8, 8)
 					Pictures(32) = My.Forms.MainForm.TileC8R1
 			End Select
 
@@ -630,7 +630,7 @@ Partial Module BoardEngine
 		Fig = Board.GetCount(x, y)
 
 		If Fig > 0 Then
-			Pieces(Fig).ResetPosition()
+			Cells(Fig).ResetPosition()
 			Pictures(Fig).Visible = False
 			Beep()
 			Return True
@@ -653,7 +653,7 @@ L1:
 		Fig = Board.GetCount(x, y)
 
 		If Fig > 0 Then
-			Pieces(Fig).ResetPosition()
+			Cells(Fig).ResetPosition()
 		End If
 L0:
 		Exit Sub
@@ -665,10 +665,10 @@ L1:
 	Public Sub DemoteToPawn(ByVal Piece As Byte)
 		Dim NewCell As New Pawn
 
-		NewCell.Counter = Pieces(Piece).Counter
+		NewCell.Counter = Cells(Piece).Counter
 		NewCell.Phase = Piece
-		NewCell.TryMoveTo(Pieces(Piece).Row, Pieces(Piece).Column)
+		NewCell.TryMoveTo(Cells(Piece).Row, Cells(Piece).Column)
 
-		Pieces(Piece) = NewCell
+		Cells(Piece) = NewCell
 	End Sub
 End Module

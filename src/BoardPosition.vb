@@ -1,5 +1,5 @@
 ''' <summary>
-''' One played move: the piece's index in Pieces, its from and to squares, the captured piece and
+''' One played move: the piece's index in Cells, its from and to squares, the captured piece and
 ''' its square, the second piece's target square (castling) and "q"c after a promotion.
 ''' </summary>
 Public Class BoardPosition

@@ -149,8 +149,8 @@ Partial Class MainForm
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = Array.IndexOf(BoardEngine.Pictures, sCell)
-        move.FromRow = BoardEngine.Pieces(move.Piece).Row
-        move.FromColumn = BoardEngine.Pieces(move.Piece).Column
+        move.FromRow = BoardEngine.Cells(move.Piece).Row
+        move.FromColumn = BoardEngine.Cells(move.Piece).Column
         ' offsetX and offsetY are the mouse position inside the dragged tile. Adding them to the
         ' tile's position gives the drop point in form coordinates.
         ' A drop off the board fails here; the square stays as far as it got, off the board or
@@ -168,7 +168,7 @@ Partial Class MainForm
         If BoardEngine.IsMoveValid(move) Then
             ' The target piece is hidden before the mover lands on its cell.
             BoardEngine.CapturePiece(move.CapturedRow, move.CapturedColumn)
-            BoardEngine.Pieces(move.Piece).TryMoveTo(move.ToRow, move.ToColumn)
+            BoardEngine.Cells(move.Piece).TryMoveTo(move.ToRow, move.ToColumn)
             If BoardEngine.IsPromotion(move.Piece, move.ToColumn) Then
                 BoardEngine.PromoteToQueen(move.Piece)
                 move.Promotion = "q"c
@@ -180,9 +180,9 @@ Partial Class MainForm
                 If move.Promotion = StringDecoder.GetString(1046110209) Then
                     BoardEngine.DemoteToPawn(move.Piece)
                 End If
-                BoardEngine.Pieces(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
+                BoardEngine.Cells(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
                 If move.Captured > 0 Then
-                    BoardEngine.Pieces(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
+                    BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
                     RefreshTile(move.Captured)
                 End If
             Else
@@ -193,9 +193,9 @@ Partial Class MainForm
         End If
         ' Chr(96 + x) turns a column number into a letter. For example, 1 gives "a" and 8 gives
         ' "h".
-        StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110217) & BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.FromRow) & move.FromColumn
-        StatusBar.Items(StringDecoder.GetString(1046112766)).Text = StringDecoder.GetString(1046110230) & BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn
-        BoardEngine.ShowStatus(BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Pieces(move.Piece).Counter)
+        StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110217) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.FromRow) & move.FromColumn
+        StatusBar.Items(StringDecoder.GetString(1046112766)).Text = StringDecoder.GetString(1046110230) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn
+        BoardEngine.ShowStatus(BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Cells(move.Piece).Counter)
         ' This runs whether or not the move was accepted, so the picture is placed from the
         ' engine's cell position rather than the drop point.
         RefreshTile(move.Piece)
@@ -291,21 +291,21 @@ Partial Class MainForm
         Dim exists As Boolean = True
         ' A lookup that throws leaves exists True.
         Try
-            If BoardEngine.Pieces(index) Is Nothing Then
+            If BoardEngine.Cells(index) Is Nothing Then
                 exists = False
             End If
         Catch
         End Try
         If exists Then
-            If BoardEngine.Pieces(index).IsActive Then
+            If BoardEngine.Cells(index).IsActive Then
                 BoardEngine.Pictures(index).Visible = True
                 BoardEngine.Pictures(index).Width = BoardEngine.CellWidth
                 BoardEngine.Pictures(index).Height = BoardEngine.CellHeight
                 ' CellWidthTwips is CellWidth * 15 and ScaleX divides by 15, so Left is Row * CellWidth.
                 ' Example: Row 3 with CellWidth 32 gives 1440 / 15 = 96.
-                BoardEngine.Pictures(index).Left = ScaleX(BoardEngine.Pieces(index).Row * BoardEngine.CellWidthTwips)
+                BoardEngine.Pictures(index).Left = ScaleX(BoardEngine.Cells(index).Row * BoardEngine.CellWidthTwips)
                 ' Example: Column 1 with CellHeight 32 gives Top = 8 * 32 = 256.
-                BoardEngine.Pictures(index).Top = ScaleY((9 - BoardEngine.Pieces(index).Column) * BoardEngine.CellHeightTwips)
+                BoardEngine.Pictures(index).Top = ScaleY((9 - BoardEngine.Cells(index).Column) * BoardEngine.CellHeightTwips)
             Else
                 BoardEngine.Pictures(index).Visible = False
             End If
@@ -342,26 +342,26 @@ Partial Class MainForm
         Dim move As New BoardPosition
         move.Reset()
         move.Piece = Array.IndexOf(BoardEngine.Pictures, TileMenu.SourceControl)
-        move.FromColumn = BoardEngine.Pieces(move.Piece).Column
-        move.FromRow = BoardEngine.Pieces(move.Piece).Row
+        move.FromColumn = BoardEngine.Cells(move.Piece).Column
+        move.FromRow = BoardEngine.Cells(move.Piece).Row
         ' The checks apply only when the piece is on row 1 or 8, with the piece named by the
         ' second string on column 5 of the same row.
-        If BoardEngine.Pieces(move.Piece).Name = StringDecoder.GetString(1046112651) And (move.FromColumn = 1 Or move.FromColumn = 8) Then
+        If BoardEngine.Cells(move.Piece).Name = StringDecoder.GetString(1046112651) And (move.FromColumn = 1 Or move.FromColumn = 8) Then
             move.Captured = BoardEngine.Board.GetCount(5, move.FromColumn)
             If move.Captured > 0 Then
-                If BoardEngine.Pieces(move.Captured).Name = StringDecoder.GetString(1046112485) Then
+                If BoardEngine.Cells(move.Captured).Name = StringDecoder.GetString(1046112485) Then
                     If move.FromRow = 1 Then
                         ' From column 1, columns 2 to 4 must be empty. From column 8, columns 7
                         ' and 6 must be empty.
                         If BoardEngine.Board.GetCount(2, move.FromColumn) = 0 And BoardEngine.Board.GetCount(3, move.FromColumn) = 0 And BoardEngine.Board.GetCount(4, move.FromColumn) = 0 Then
                             BoardEngine.Castle(move)
-                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110262), BoardEngine.Pieces(move.Piece).Counter)
+                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110262), BoardEngine.Cells(move.Piece).Counter)
                             StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110262)
                         End If
                     ElseIf move.FromRow = 8 Then
                         If BoardEngine.Board.GetCount(7, move.FromColumn) = 0 And BoardEngine.Board.GetCount(6, move.FromColumn) = 0 Then
                             BoardEngine.Castle(move)
-                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110274), BoardEngine.Pieces(move.Piece).Counter)
+                            BoardEngine.ShowStatus(StringDecoder.GetString(1046110274), BoardEngine.Cells(move.Piece).Counter)
                             StatusBar.Items(StringDecoder.GetString(1046112740)).Text = StringDecoder.GetString(1046110274)
                         End If
                     End If
@@ -398,11 +398,11 @@ Partial Class MainForm
             If move.Promotion = StringDecoder.GetString(1046110209) Then
                 BoardEngine.DemoteToPawn(move.Piece)
             End If
-            BoardEngine.Pieces(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
+            BoardEngine.Cells(move.Piece).TryMoveTo(move.FromRow, move.FromColumn)
             RefreshTile(move.Piece)
-            BoardEngine.ShowStatus(StringDecoder.GetString(1046110284) & BoardEngine.Pieces(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Pieces(move.Piece).Counter)
+            BoardEngine.ShowStatus(StringDecoder.GetString(1046110284) & BoardEngine.Cells(move.Piece).Name & Chr(96 + move.ToRow) & move.ToColumn, BoardEngine.Cells(move.Piece).Counter)
             If move.Captured > 0 Then
-                BoardEngine.Pieces(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
+                BoardEngine.Cells(move.Captured).TryMoveTo(move.CapturedRow, move.CapturedColumn)
                 RefreshTile(move.Captured)
             End If
             ' Each click removes one recorded move and hands the turn back.

@@ -3,8 +3,8 @@ Public Class CastlingTests
     <Fact>
     Public Sub ResolveTurnPutsTheH1RookOnF1AndTheKingOnG1()
         Dim form As MainForm = Game.NewGame()
-        BoardEngine.Pieces(6).ResetPosition()
-        BoardEngine.Pieces(7).ResetPosition()
+        BoardEngine.Cells(6).ResetPosition()
+        BoardEngine.Cells(7).ResetPosition()
         Dim before As Integer = BoardEngine.History.GetCount()
         Dim move As New BoardPosition
         move.Reset()

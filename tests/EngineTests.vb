@@ -4,9 +4,9 @@ Public Class EngineTests
     Private Shared Function Moves(ByVal side As Integer) As List(Of String)
         Dim found As New List(Of String)
         For i As Byte = 1 To 32
-            If BoardEngine.Pieces(i).IsActive And BoardEngine.Pieces(i).Counter = side Then
-                For j As Byte = 1 To BoardEngine.Pieces(i).GenerateMoves()
-                    found.Add(i & ":" & BoardEngine.Pieces(i).GetMoveRow(j) & ":" & BoardEngine.Pieces(i).GetMoveColumn(j))
+            If BoardEngine.Cells(i).IsActive And BoardEngine.Cells(i).Counter = side Then
+                For j As Byte = 1 To BoardEngine.Cells(i).GenerateMoves()
+                    found.Add(i & ":" & BoardEngine.Cells(i).GetMoveRow(j) & ":" & BoardEngine.Cells(i).GetMoveColumn(j))
                 Next
             End If
         Next
@@ -93,7 +93,7 @@ Public Class EngineTests
     Public Sub SelectMoveRefusesAnIndexPastTheGeneratedMoves()
         ' White rook h1, White king e1, Black king e8.
         Game.Position(8, 8, 1, 5, 5, 1, 29, 5, 8)
-        Dim rook As ChessPiece = BoardEngine.Pieces(8)
+        Dim rook As ChessPiece = BoardEngine.Cells(8)
         Dim past As Byte = rook.GenerateMoves() + 1
         Dim selected As Boolean = True
 

@@ -27,10 +27,10 @@ Friend Module Game
     Function Position(ByVal ParamArray placements() As Integer) As MainForm
         Dim main As MainForm = NewGame()
         For i As Short = 1 To 32
-            BoardEngine.Pieces(i).ResetPosition()
+            BoardEngine.Cells(i).ResetPosition()
         Next
         For k As Integer = 0 To placements.Length - 1 Step 3
-            BoardEngine.Pieces(placements(k)).TryMoveTo(CByte(placements(k + 1)), CByte(placements(k + 2)))
+            BoardEngine.Cells(placements(k)).TryMoveTo(CByte(placements(k + 1)), CByte(placements(k + 2)))
         Next
         For i As Short = 1 To 32
             main.RefreshTile(i)
@@ -85,9 +85,9 @@ Friend Module Game
 
     ''' <summary>Piece i stands on the square (file, rank) and its tile is drawn there.</summary>
     Sub AssertTileOn(ByVal i As Integer, ByVal file As Integer, ByVal rank As Integer)
-        Assert.True(BoardEngine.Pieces(i).IsActive)
-        Assert.Equal(file, CInt(BoardEngine.Pieces(i).Row))
-        Assert.Equal(rank, CInt(BoardEngine.Pieces(i).Column))
+        Assert.True(BoardEngine.Cells(i).IsActive)
+        Assert.Equal(file, CInt(BoardEngine.Cells(i).Row))
+        Assert.Equal(rank, CInt(BoardEngine.Cells(i).Column))
         Assert.True(BoardEngine.Pictures(i).Visible)
         Assert.Equal(file * BoardEngine.CellWidth, BoardEngine.Pictures(i).Left)
         Assert.Equal((9 - rank) * BoardEngine.CellHeight, BoardEngine.Pictures(i).Top)

@@ -10,7 +10,7 @@ Public Class LogTests
 
         Dim log As TextViewForm = TextViewForm.GetInstance()
         Assert.True(log.Visible)
-        Assert.Contains(BoardEngine.Pieces(13).Name & "e4", log.Display.Text)
+        Assert.Contains(BoardEngine.Cells(13).Name & "e4", log.Display.Text)
 
         Dim text As String = New String("x"c, 3000) & "end"
         TextEntry.AppendInput(text)

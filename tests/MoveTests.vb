@@ -59,7 +59,7 @@ Public Class MoveTests
         Game.Drag(1, 5, 6)
 
         Game.AssertTileOn(1, 5, 6)
-        Assert.False(BoardEngine.Pieces(31).IsActive)
+        Assert.False(BoardEngine.Cells(31).IsActive)
         Assert.False(BoardEngine.Pictures(31).Visible)
         Assert.Equal(31, CInt(BoardEngine.History.Peek().Captured))
         Assert.Equal(-1, BoardEngine.TurnSign)

@@ -7,7 +7,7 @@ Public Class PromotionTests
 
         Game.Drag(9, 1, 8)
 
-        Dim queen As ChessPiece = BoardEngine.Pieces(9)
+        Dim queen As ChessPiece = BoardEngine.Cells(9)
         Assert.IsType(Of Queen)(queen)
         Assert.Equal(1, CInt(queen.Counter))
         Game.AssertTileOn(9, 1, 8)
@@ -35,8 +35,8 @@ Public Class PromotionTests
 
         BoardEngine.PlayMove(17, 1)
 
-        Assert.IsType(Of Queen)(BoardEngine.Pieces(17))
-        Assert.Equal(-1, CInt(BoardEngine.Pieces(17).Counter))
+        Assert.IsType(Of Queen)(BoardEngine.Cells(17))
+        Assert.Equal(-1, CInt(BoardEngine.Cells(17).Counter))
         Game.AssertTileOn(17, 2, 1)
         Assert.Equal("q"c, BoardEngine.History.Peek().Promotion)
     End Sub
