@@ -21,16 +21,16 @@ Partial Module BoardEngine
 	''' Plays the MoveNumber-th entry of the piece's move list, so GenerateMoves runs first to make
 	''' GetMoveRow and GetMoveColumn refer to the current position.
 	''' </summary>
-	Public Sub PlayMove(ByVal Piece As Byte, ByVal MoveNumber As Byte)
+	Public Sub PlayMove(ByVal Move As Byte, ByVal MoveNumber As Byte)
 		Dim MovedFigure As New BoardPosition
 
 		'move initialization
-		Cells(Piece).GenerateMoves()
-		MovedFigure.Piece = Piece
-		MovedFigure.FromRow = Cells(Piece).Row
-		MovedFigure.FromColumn = Cells(Piece).Column
-		MovedFigure.ToRow = Cells(Piece).GetMoveRow(MoveNumber)
-		MovedFigure.ToColumn = Cells(Piece).GetMoveColumn(MoveNumber)
+		Cells(Move).GenerateMoves()
+		MovedFigure.Piece = Move
+		MovedFigure.FromRow = Cells(Move).Row
+		MovedFigure.FromColumn = Cells(Move).Column
+		MovedFigure.ToRow = Cells(Move).GetMoveRow(MoveNumber)
+		MovedFigure.ToColumn = Cells(Move).GetMoveColumn(MoveNumber)
 
 		' Captured holds the index in Cells of the piece on the target square, or 0 when the
 		' square is empty.
@@ -105,12 +105,12 @@ Partial Module BoardEngine
 	''' Adds the piece's number of generated moves to Value1 for Color's pieces, otherwise to
 	''' Value2.
 	''' </summary>
-	Public Sub TallyMobility(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Short, ByRef Value2 As Short)
+	Public Sub TallyMobility(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Short, ByRef Value2 As Short)
 		Dim FigValue As Short
 
-		FigValue = piece.GenerateMoves()
+		FigValue = move.GenerateMoves()
 
-		If piece.Counter = Color Then
+		If move.Counter = Color Then
 			Value1 = Value1 + FigValue
 		Else
 			Value2 = Value2 + FigValue
@@ -122,16 +122,16 @@ Partial Module BoardEngine
 	''' Each capture target gets its TargetRow raised by one. TallyUnguarded later treats a piece with
 	''' TargetRow 0 as not attacked.
 	''' </summary>
-	Public Sub TallyGuarded(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyGuarded(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim Fig As Byte
 		Dim FigValue As Byte
 		Dim c As Byte
 		Dim Count As Byte
 
-		Count = piece.GenerateCaptures()
+		Count = move.GenerateCaptures()
 
 		For c = 1 To Count
-			Fig = Board.GetCount(piece.GetCaptureRow(c), piece.GetCaptureColumn(c))
+			Fig = Board.GetCount(move.GetCaptureRow(c), move.GetCaptureColumn(c))
 			FigValue = Cells(Fig).Side
 			Cells(Fig).TargetRow = Cells(Fig).TargetRow + 1
 
@@ -145,7 +145,7 @@ Partial Module BoardEngine
 				FigValue = 0
 			End If
 
-			If piece.Counter = Color Then
+			If move.Counter = Color Then
 				Value1 = Value1 + FigValue
 			Else
 				Value2 = Value2 + FigValue
@@ -157,28 +157,28 @@ Partial Module BoardEngine
 	''' For Color's pieces a flag-2 move onto a piece adds that piece's Side, times four unless the
 	''' mover's Side is lower. With mover Side 3 and target Side 1 it adds 4.
 	''' </summary>
-	Public Sub TallyAttacks(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+	Public Sub TallyAttacks(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
 		Dim PiecePos As Byte
 		Dim FigValue As Byte
-		Dim attacked As Byte
+		Dim attackingpieces As Byte
 		Dim Count As Byte
 
 		Try
-			Count = piece.GenerateMoves()
+			Count = move.GenerateMoves()
 			For PiecePos = 1 To Count
-				If piece.GetMoveFlag(PiecePos) = 2 Then
-					attacked = Board.GetCount(piece.GetMoveRow(PiecePos), piece.GetMoveColumn(PiecePos))
-					FigValue = Cells(attacked).Side
+				If move.GetMoveFlag(PiecePos) = 2 Then
+					attackingpieces = Board.GetCount(move.GetMoveRow(PiecePos), move.GetMoveColumn(PiecePos))
+					FigValue = Cells(attackingpieces).Side
 
-					If piece.Counter = Color Then
-						If piece.Side < Cells(attacked).Side Then
+					If move.Counter = Color Then
+						If move.Side < Cells(attackingpieces).Side Then
 							Value1 = Value1 + FigValue
 						Else
 							Value1 = Value1 + FigValue * 4
 						End If
 					Else
 						' Counts flag-2 moves of the other side on the mover itself.
-						piece.TargetColumn = piece.TargetColumn + 1
+						move.TargetColumn = move.TargetColumn + 1
 						Value2 = Value2 + FigValue
 					End If
 				End If
@@ -214,11 +214,11 @@ Partial Module BoardEngine
 		Next
 	End Sub
 
-	Public Sub TallyMaterial(ByRef piece As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
-		If piece.Counter = Color Then
-			Value1 = Value1 + (piece.Side * 2)
+	Public Sub TallyMaterial(ByRef move As ChessPiece, ByVal Color As Short, ByRef Value1 As Integer, ByRef Value2 As Integer)
+		If move.Counter = Color Then
+			Value1 = Value1 + (move.Side * 2)
 		Else
-			Value2 = Value2 + (piece.Side * 2)
+			Value2 = Value2 + (move.Side * 2)
 		End If
 	End Sub
 

@@ -6,14 +6,14 @@ Public Class ChessPiece
     Private mname As String
     Private mseed As Integer
     Private mcounter As Short
-    Private mnumberOfMoves As Byte
+    Private mnumberofsubpossibilities As Byte
     Private mphase As Byte
     Private mactive As Boolean
     Private mside As Byte
     'Row position of the piece.
-    Private mrow As Byte
+    Private mrowPositionInit As Byte
     'Column position of the piece.
-    Private mcolumn As Byte
+    Private mcolumnPositionInit As Byte
     Private mtargetRow As Byte
     Private mtargetColumn As Byte
     Private mblocked As Boolean
@@ -23,12 +23,12 @@ Public Class ChessPiece
     ''' unused. Column 2 holds 1 for a move to an empty cell and 2 for a capture. A rook has at most
     ''' 14 targets, which fits.
     ''' </summary>
-    Private moves(28, 3) As Byte 'Row, Column, Direction.
+    Private subPossibilities_r_c_d(28, 3) As Byte 'Row, Column, Direction.
     ''' <summary>
     ''' Filled from index 1. The rook adds at most one entry per line, so 4, and the base piece at
     ''' most 1.
     ''' </summary>
-    Private captures(8, 3) As Byte 'Row, Column, Direction.
+    Private valideSub(8, 3) As Byte 'Row, Column, Direction.
 
     ''' <summary>
     ''' Constructeur de la classe.
@@ -43,8 +43,8 @@ Public Class ChessPiece
         mside = p_side
         mcounter = 0
 
-        mrow = 0
-        mcolumn = 0
+        mrowPositionInit = 0
+        mcolumnPositionInit = 0
         mtargetRow = 0
 
         mactive = True
@@ -53,7 +53,7 @@ Public Class ChessPiece
 
         ' The new piece sits at row 0, column 0, outside the 1 to 8 range GenerateCaptures
         ' accepts, until SelectMove or TryMoveTo places it.
-        Call BoardState.SetCell(mrow, mcolumn, mphase, mcounter)
+        Call BoardState.SetCell(mrowPositionInit, mcolumnPositionInit, mphase, mcounter)
 
     End Sub
 
@@ -86,10 +86,10 @@ Public Class ChessPiece
 
     Public Overridable Property NumberOfMoves() As Byte
         Get
-            Return mnumberOfMoves
+            Return mnumberofsubpossibilities
         End Get
         Set(ByVal value As Byte)
-            mnumberOfMoves = value
+            mnumberofsubpossibilities = value
         End Set
     End Property
 
@@ -146,63 +146,63 @@ Public Class ChessPiece
 
     Public Overridable Property Row() As Byte
         Get
-            Return mrow
+            Return mrowPositionInit
         End Get
         Set(ByVal value As Byte)
-            mrow = value
+            mrowPositionInit = value
         End Set
     End Property
 
     Public Overridable Property Column() As Byte
         Get
-            Return mcolumn
+            Return mcolumnPositionInit
         End Get
         Set(ByVal value As Byte)
-            mcolumn = value
+            mcolumnPositionInit = value
         End Set
     End Property
 
     Public Overridable Function GetMoveRow(ByVal length As Byte) As Byte
         'Valeur indiquant la ligne de l'element du tableau des deplacements.
-        GetMoveRow = moves(length, 0)
+        GetMoveRow = subPossibilities_r_c_d(length, 0)
     End Function
 
     Public Overridable Sub SetMoveRow(ByVal length As Byte, ByVal Value As Byte)
-        moves(length, 0) = Value
+        subPossibilities_r_c_d(length, 0) = Value
     End Sub
 
     Public Overridable Function GetMoveColumn(ByRef length As Byte) As Byte
         'Valeur indiquant la colonne de l'element du tableau des deplacements.
-        GetMoveColumn = moves(length, 1)
+        GetMoveColumn = subPossibilities_r_c_d(length, 1)
     End Function
 
     Public Overridable Sub SetMoveColumn(ByVal length As Byte, ByVal Value As Byte)
-        moves(length, 1) = Value
+        subPossibilities_r_c_d(length, 1) = Value
     End Sub
 
     Public Overridable Function GetMoveFlag(ByRef length As Byte) As Byte
         'Valeur indiquant le type de l'element du tableau des deplacements.
-        GetMoveFlag = moves(length, 2)
+        GetMoveFlag = subPossibilities_r_c_d(length, 2)
     End Function
 
     Public Overridable Sub SetMoveFlag(ByVal length As Byte, ByVal Value As Byte)
-        moves(length, 2) = Value
+        subPossibilities_r_c_d(length, 2) = Value
     End Sub
 
     Public Overridable Function GetCaptureRow(ByRef length As Byte) As Byte
-        GetCaptureRow = captures(length, 0)
+        GetCaptureRow = valideSub(length, 0)
     End Function
 
     Public Overridable Sub SetCaptureRow(ByVal length As Byte, ByVal Value As Byte)
-        captures(length, 0) = Value
+        valideSub(length, 0) = Value
     End Sub
 
     Public Overridable Function GetCaptureColumn(ByRef length As Byte) As Byte
-        GetCaptureColumn = captures(length, 1)
+        GetCaptureColumn = valideSub(length, 1)
     End Function
 
     Public Overridable Sub SetCaptureColumn(ByVal length As Byte, ByVal Value As Byte)
-        captures(length, 1) = Value
+        valideSub(length, 1) = Value
     End Sub
 
     ''' <summary>
@@ -214,20 +214,20 @@ Public Class ChessPiece
         SelectMove = False
 
         'Verifie le nombre d'element dans le tableau.
-        If Value_d > mnumberOfMoves Then
-            MsgBox("Valeur " & CStr(Value_d) & " out ofindex. Only " & CStr(mnumberOfMoves))
+        If Value_d > mnumberofsubpossibilities Then
+            MsgBox("Valeur " & CStr(Value_d) & " out ofindex. Only " & CStr(mnumberofsubpossibilities))
             Exit Function
         End If
 
         ' The old cell must be cleared before the position changes; after the assignments below,
         ' this call would clear the target cell instead.
-        Call BoardState.SetCell(mrow, mcolumn, 0, 0)
+        Call BoardState.SetCell(mrowPositionInit, mcolumnPositionInit, 0, 0)
 
         mactive = True
-        mrow = moves(Value_d, 0)
-        mcolumn = moves(Value_d, 1)
+        mrowPositionInit = subPossibilities_r_c_d(Value_d, 0)
+        mcolumnPositionInit = subPossibilities_r_c_d(Value_d, 1)
 
-        Call BoardState.SetCell(mrow, mcolumn, mphase, mcounter)
+        Call BoardState.SetCell(mrowPositionInit, mcolumnPositionInit, mphase, mcounter)
 
         Return True
 L0:
@@ -246,14 +246,14 @@ L1:
         Dim isValide As Boolean = False
         Try
             'Libere la case actuelle.
-            Call BoardState.SetCell(mrow, mcolumn, 0, 0)
+            Call BoardState.SetCell(mrowPositionInit, mcolumnPositionInit, 0, 0)
 
             mactive = True
-            mrow = Value_r
-            mcolumn = Value_c
+            mrowPositionInit = Value_r
+            mcolumnPositionInit = Value_c
 
             'Occupe la nouvelle case.
-            Call BoardState.SetCell(mrow, mcolumn, mphase, mcounter)
+            Call BoardState.SetCell(mrowPositionInit, mcolumnPositionInit, mphase, mcounter)
 
             isValide = True
         Catch ex As Exception
@@ -268,10 +268,10 @@ L1:
     ''' </summary>
     Public Overridable Sub ResetPosition()
         On Error GoTo L1
-        Call BoardState.SetCell(mrow, mcolumn, 0, 0)
+        Call BoardState.SetCell(mrowPositionInit, mcolumnPositionInit, 0, 0)
         mactive = False
-        mrow = 0
-        mcolumn = 0
+        mrowPositionInit = 0
+        mcolumnPositionInit = 0
 L0:
         Exit Sub
 L1:
@@ -289,29 +289,29 @@ L1:
         Dim row As Short, column As Short, returned As Short
 
         If IsActive Then
-            row = mrow
-            column = mcolumn + Counter
+            row = mrowPositionInit
+            column = mcolumnPositionInit + Counter
             returned = BoardState.GetCell(row, column, Counter)
             If returned = 0 Then
                 count += 1
-                moves(count, 0) = CByte(row)
-                moves(count, 1) = CByte(column)
-                moves(count, 2) = 1
-                If (mcolumn = 2 And Counter = 1) Or mcolumn = 7 Then
-                    column = CShort(mcolumn + 2 * Counter)
+                subPossibilities_r_c_d(count, 0) = CByte(row)
+                subPossibilities_r_c_d(count, 1) = CByte(column)
+                subPossibilities_r_c_d(count, 2) = 1
+                If (mcolumnPositionInit = 2 And Counter = 1) Or mcolumnPositionInit = 7 Then
+                    column = CShort(mcolumnPositionInit + 2 * Counter)
                     returned = BoardState.GetCell(row, column, Counter)
                     If returned = 0 Then
                         count += 1
-                        moves(count, 0) = CByte(row)
-                        moves(count, 1) = CByte(column)
-                        moves(count, 2) = 1
+                        subPossibilities_r_c_d(count, 0) = CByte(row)
+                        subPossibilities_r_c_d(count, 1) = CByte(column)
+                        subPossibilities_r_c_d(count, 2) = 1
                     End If
                 End If
             End If
         End If
 
         ' SelectMove compares its index against this stored count.
-        mnumberOfMoves = count
+        mnumberofsubpossibilities = count
         Return count
     End Function
 
@@ -325,16 +325,16 @@ L1:
         Dim returned As Short
 
         If IsActive Then
-            row = mrow
-            column = mcolumn + Counter
+            row = mrowPositionInit
+            column = mcolumnPositionInit + Counter
             ' Board coordinates run 1 to 8; cells outside are never read.
             If row >= 1 And row <= 8 And column >= 1 And column <= 8 Then
                 returned = BoardState.GetCell(row, column, Counter)
                 If returned = Counter Then
                     count += 1
-                    captures(count, 0) = CByte(row)
-                    captures(count, 1) = CByte(column)
-                    captures(count, 2) = 2
+                    valideSub(count, 0) = CByte(row)
+                    valideSub(count, 1) = CByte(column)
+                    valideSub(count, 2) = 2
                 End If
             End If
         End If
